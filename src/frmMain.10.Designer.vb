@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuFswNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatchSep0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswPatchBacktrack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatchUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatchDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHold As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldBankUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldBankDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldBankNow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPatchOrHoldSep0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswOrHoldPage1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldPage2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldPage3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldPage4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswOrHoldPagePrev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHold As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHoldPage1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHoldPage2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHoldPage3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHoldPage4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAndHoldPagePrev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswMainSep0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents grpEffectRelays As System.Windows.Forms.GroupBox
+    Friend WithEvents lstFxOnRelay1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lstFxOffRelay1 As System.Windows.Forms.ComboBox
+    Friend WithEvents labTapCount As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents lstFxOnRelay4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lstFxOffRelay4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents lstFxOnRelay3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lstFxOffRelay3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents lstFxOnRelay2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lstFxOffRelay2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents grpAxeFx As System.Windows.Forms.GroupBox
+    Friend WithEvents chkAxeFxBlocks As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAxeFxPatchName As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAxeFxTempoTap As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAxeFxTempoBT As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAxeFxTuner As System.Windows.Forms.CheckBox
+    Friend WithEvents lstAxeFxModel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lstPedalXY As System.Windows.Forms.ComboBox
+    Friend WithEvents labPedalXY As System.Windows.Forms.Label
+    Friend WithEvents chkPcRelays As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuFswPagePrev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents imgLED As System.Windows.Forms.ImageList
+    Friend WithEvents labPageWarning As System.Windows.Forms.Label
+    Friend WithEvents grpProgAndFx As System.Windows.Forms.GroupBox
+    Friend WithEvents labDescOvr As System.Windows.Forms.Label
+    Friend WithEvents labDescLib As System.Windows.Forms.Label
+    Friend WithEvents pnlADC As System.Windows.Forms.Panel
+    Friend WithEvents chkBankProgChange As System.Windows.Forms.CheckBox
+    Friend WithEvents labPatchMin As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents pnlPatch As System.Windows.Forms.Panel
+    Friend WithEvents pnlPC As System.Windows.Forms.Panel
+    Friend WithEvents mnuFswPatchBank As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoGoto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPage1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPage2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPage3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPage4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPagePrev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswBankA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankG As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankJ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswBankP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoSep0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswAlsoNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatchOrHoldSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents labFileMsg As System.Windows.Forms.Label
+    Friend WithEvents mnuFswEffectRelays As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageLedBlue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageLedCyan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageLedMagenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageLedWhite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageLedFlashing As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents txtPageName As System.Windows.Forms.TextBox
+    Friend WithEvents labHeelInfo As System.Windows.Forms.Label
+    Friend WithEvents mnuFswSendMIDI As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuHelpFootswitch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpOverrides As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpLibrary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectRelay1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectRelay2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectRelay3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectRelay4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents chkToggleMomentary As CheckBox
+    Friend WithEvents tabUpDown As TabPage
+    Friend WithEvents spnUpDownStart As NumericUpDown
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents spnUpDownCcNum As NumericUpDown
+    Friend WithEvents spnDownLimit As NumericUpDown
+    Friend WithEvents spnUpLimit As NumericUpDown
+    Friend WithEvents chkCcUpDown As CheckBox
+    Friend WithEvents chkLibraryUpDown As CheckBox
+    Friend WithEvents chkRelayUpDown As CheckBox
+    Friend WithEvents chkUpDownStartSend As CheckBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents scrUpDown As HScrollBar
+    Friend WithEvents labUpDownNumber As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents mnuFswFxUp1 As ToolStripMenuItem
+    Friend WithEvents mnuFswFxDown1 As ToolStripMenuItem
+    Friend WithEvents mnuFswFxUp2 As ToolStripMenuItem
+    Friend WithEvents mnuFswFxDown2 As ToolStripMenuItem
+    Friend WithEvents mnuFswEffectSep3 As ToolStripSeparator
+    Friend WithEvents spnStartupBook As NumericUpDown
+    Friend WithEvents chkStartupBook As CheckBox
+    Friend WithEvents txtLibrary As TextBox
+    Friend WithEvents chkAllowPcReset As CheckBox
+    Friend WithEvents pnlLib As Panel
+    Friend WithEvents mnuFswMainSep2 As ToolStripSeparator
+    Friend WithEvents tbrMain As ToolStrip
+    Friend WithEvents tbrNew As ToolStripButton
+    Friend WithEvents tbrOpen As ToolStripButton
+    Friend WithEvents tbrSave As ToolStripButton
+    Friend WithEvents tbrSaveAs As ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents tbrHelp As ToolStripButton
+    Friend WithEvents tbrClose As ToolStripButton
+    Friend WithEvents cmbMode As ToolStripComboBox
+    Friend WithEvents tbrRun As ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+    Implements System.Windows.Forms.IMessageFilter
+
+    Friend WithEvents labModelPic As System.Windows.Forms.Label
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BasicOperationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvancedOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RunEmulatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents labModel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents lstPageBank As System.Windows.Forms.ComboBox
+    Friend WithEvents labPageBank As System.Windows.Forms.Label
+    Friend WithEvents labPageName As System.Windows.Forms.Label
+    Friend WithEvents labFxSplit As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents spnUpDownStep As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lstAFX3Block As System.Windows.Forms.ComboBox
+    Friend WithEvents labAFX3Block As System.Windows.Forms.Label
+    Friend WithEvents chkAFX3Block As System.Windows.Forms.CheckBox
+    Friend WithEvents labMidiCcNum As System.Windows.Forms.Label
+    Friend WithEvents optMidiCC As System.Windows.Forms.RadioButton
+    Friend WithEvents optMidiLib As System.Windows.Forms.RadioButton
+    Friend WithEvents optMidiPC As System.Windows.Forms.RadioButton
+    Friend WithEvents labMidiPcType As System.Windows.Forms.Label
+    Friend WithEvents labInfoCC As System.Windows.Forms.Label
+    Friend WithEvents chkAxeFxSceneName As System.Windows.Forms.CheckBox
+    Friend WithEvents labTapInfo As System.Windows.Forms.Label
+    Friend WithEvents butDisplay As System.Windows.Forms.Button
+    Friend WithEvents chkUpDownLoop As System.Windows.Forms.CheckBox
+    Friend WithEvents labBS2 As System.Windows.Forms.Label
+    Friend WithEvents optPedalBS2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optPedalController As System.Windows.Forms.RadioButton
+    Friend WithEvents grpBS2 As System.Windows.Forms.GroupBox
+    Friend WithEvents optBS2Patch As System.Windows.Forms.RadioButton
+    Friend WithEvents optBS2Bank As System.Windows.Forms.RadioButton
+    Friend WithEvents optBS2Page As System.Windows.Forms.RadioButton
+    Friend WithEvents optBS2UpDown2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optBS2UpDown1 As System.Windows.Forms.RadioButton
+    Friend WithEvents labConnectedPedal As System.Windows.Forms.Label
+    Friend WithEvents labPedalOverrideWarning As System.Windows.Forms.Label
+    Friend WithEvents labUpDownWarningStep0 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents labUpDownWarningLib0 As System.Windows.Forms.Label
+    Friend WithEvents mnuFswEffectSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswPageUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPageDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkBacktrackPedals As System.Windows.Forms.CheckBox
+    Friend WithEvents labAboutUpDown As System.Windows.Forms.Label
+    Friend WithEvents mnuFswPageSelect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswAlsoPageSelect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPageUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswAlsoPageDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+End Class

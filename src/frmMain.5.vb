@@ -1,0 +1,376 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+    Implements IMessageFilter
+
+    Private Sub ShowPatchAndSceneWarning()
+        Const strError As String = "When selecting both patch and scene names, the MFC will display the Axe-FX patch name at the top left instead of the current bank for patches that send MIDI PC numbers.  " & _
+      "The bank will be shown when changing banks." & vbLf & vbLf & "The Axe-FX scene name will be shown as usual at the bottom left and is updated for MFC patches that send Library Books or CC numbers."
+
+        ' The message appears only while bSetData is True, and at most once until
+        ' OnceWarning.bPatchAndScene is cleared again.
+        If OnceWarning.bPatchAndScene = False And bSetData = True Then
+            MessageBox.Show(strError, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            OnceWarning.bPatchAndScene = True
+        End If
+    End Sub
+
+#Region " Change Patch Tab "
+    Private Sub labInfoCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labInfoCC.Click
+        Dim s As String = ""
+
+        s = "A MIDI CC message sends two pieces of information: a NUMBER and a VALUE." & vbLf & vbLf
+        s += "The NUMBER controls which paramter is affected."
+        s += "  For example, your equipment might be configured so that CC number 7 controls volume, and an Axe-FX by defualt is set so that CC number 34 selects scenes." & vbLf & vbLf
+        s += "The VALUE sets controls 'how much' the paramter is affected."
+        s += "  For example, a volume level value of 0 would be off, and a value of 127 would be maximum volume."
+        s += "  Axe-FX scene values are 0 to 7 for scenes 1 to 8 (the scene selected is 1 higher than the CC value)." & vbLf & vbLf
+        s += "When using MFC patches to send CC messages, set the CC NUMBER on the 'MIDI' tab, and set the VALUES you need for each patch on the 'MFC Patches' tab."
+
+        MessageBox.Show(s, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub scrPatchSettings_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scrPatchChange.ValueChanged
+        ' Zero means the default patch change settings, and any other value is an override number.
+        ' The label is set before DisplayPatchChange reloads the controls.
+        If sender.Value = 0 Then
+            labPatchSet.Text = "Default"
+        Else
+            labPatchSet.Text = "Patch Override " & sender.Value.ToString
+        End If
+        DisplayPatchChange()
+    End Sub
+
+    '** MFC7 (scrPatchChange.Value 1-127) Patch to be changed, or zero to get the Default Patch Change settings
+    '** MFC4 (scrPatchChange.Value 0-30) data 5 for default patch, or 872+(scrPatchChange.Value-1)*2 for patch overrides **
+    Private Function GetPcBaseAddress() As Integer
+        Dim s As Integer = scrPatchChange.Value
+        ' Zero selects the default settings at address 5. Each override takes 2 bytes from 872:
+        ' override 1 gives 872 and override 3 gives 876. Byte 0 holds a CC number or a marker, and
+        ' byte 1 holds the value.
+        Return CInt(IIf(s = 0, 5, 872 + (s - 1) * 2))
+    End Function
+
+    Private Sub spnWaitAfterPC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnWaitAfterPC.ValueChanged
+        ' This byte sits at a fixed address, so one wait time applies to every patch rather than
+        ' to the selected override.
+        SetData(450, CByte(sender.Value))
+    End Sub
+
+    Private Sub lstPcGotoPage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPcGotoPage.SelectedIndexChanged
+        ' Only the bits under mask &H7 of byte 97 are meant to change, so the list index has to
+        ' stay within 0-7.
+        SetDataMask(97, &H7, CByte(lstPcGotoPage.SelectedIndex))
+    End Sub
+
+    Private Sub butPcEvents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPcEvents.Click
+        frmPcEvents.ShowDialog(Me)
+        frmPcEvents = Nothing
+    End Sub
+
+    Private Sub lstPcRelay1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPcRelay1.SelectedIndexChanged
+        ' Bits 16/32/64/128 of base+1 enable relays 1-4, and bits 1/2/4/8 hold each relay's state.
+        ' Index 0 clears only the enable bit and leaves the state bit untouched.
+        Select Case sender.SelectedIndex
+            Case 0
+                SetDataBit(16, False, GetPcBaseAddress() + 1)
+            Case 1
+                SetDataBit(16, True, GetPcBaseAddress() + 1)
+                SetDataBit(1, False, GetPcBaseAddress() + 1)
+            Case 2
+                SetDataBit(16, True, GetPcBaseAddress() + 1)
+                SetDataBit(1, True, GetPcBaseAddress() + 1)
+        End Select
+    End Sub
+
+    Private Sub lstPcRelay2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPcRelay2.SelectedIndexChanged
+        Select Case sender.SelectedIndex
+            Case 0
+                SetDataBit(32, False, GetPcBaseAddress() + 1)
+            Case 1
+                SetDataBit(32, True, GetPcBaseAddress() + 1)
+                SetDataBit(2, False, GetPcBaseAddress() + 1)
+            Case 2
+                SetDataBit(32, True, GetPcBaseAddress() + 1)
+                SetDataBit(2, True, GetPcBaseAddress() + 1)
+        End Select
+    End Sub
+
+    Private Sub lstPcRelay3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPcRelay3.SelectedIndexChanged
+        Select Case sender.SelectedIndex
+            Case 0
+                SetDataBit(64, False, GetPcBaseAddress() + 1)
+            Case 1
+                SetDataBit(64, True, GetPcBaseAddress() + 1)
+                SetDataBit(4, False, GetPcBaseAddress() + 1)
+            Case 2
+                SetDataBit(64, True, GetPcBaseAddress() + 1)
+                SetDataBit(4, True, GetPcBaseAddress() + 1)
+        End Select
+    End Sub
+
+    Private Sub lstPcRelay4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPcRelay4.SelectedIndexChanged
+        Select Case sender.SelectedIndex
+            Case 0
+                SetDataBit(128, False, GetPcBaseAddress() + 1)
+            Case 1
+                SetDataBit(128, True, GetPcBaseAddress() + 1)
+                SetDataBit(8, False, GetPcBaseAddress() + 1)
+            Case 2
+                SetDataBit(128, True, GetPcBaseAddress() + 1)
+                SetDataBit(8, True, GetPcBaseAddress() + 1)
+        End Select
+    End Sub
+
+    Private Sub chkPcCcNum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPcCcNum.CheckedChanged
+        If sender.Checked Then
+            ' The other boxes must be cleared before the marker is written. Their handlers write
+            ' 255 to base+0, which would otherwise overwrite the CC number.
+            chkPcLib.Checked = False
+            chkPcRelays.Checked = False
+            SetData(GetPcBaseAddress() + 0, CByte(spnPcCcNum.Value))
+            SetData(GetPcBaseAddress() + 1, CByte(spnPcCcVal.Value))
+        Else
+            ' Only the marker byte is reset to 255 (nothing sent). The stored value byte is left
+            ' as it was.
+            SetData(GetPcBaseAddress() + 0, 255)
+        End If
+        spnPcCcNum.Enabled = sender.Checked
+        spnPcCcVal.Enabled = sender.Checked
+    End Sub
+
+    Private Sub chkPcLib_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPcLib.CheckedChanged
+        If sender.Checked Then
+            chkPcCcNum.Checked = False
+            chkPcRelays.Checked = False
+            ' 129 marks the pair as a Library Book selection rather than a CC number. 128 marks
+            ' relays and 130 marks a block toggle.
+            SetData(GetPcBaseAddress() + 0, 129)
+            SetData(GetPcBaseAddress() + 1, CByte(spnPcLib.Value))
+            LibMaxWarning(CByte(spnPcLib.Value))
+        Else
+            SetData(GetPcBaseAddress() + 0, 255)
+        End If
+        spnPcLib.Enabled = sender.Checked
+    End Sub
+
+    Private Sub chkPcRelays_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPcRelays.CheckedChanged
+        grpPcRelays.Visible = sender.Checked
+        If sender.Checked Then
+            chkPcCcNum.Checked = False
+            chkPcLib.Checked = False
+            SetData(GetPcBaseAddress() + 0, 128)
+            ' GetRelaysValue packs the four relay lists into the single value byte, in the same
+            ' bit layout the relay list handlers use.
+            SetData(GetPcBaseAddress() + 1, GetRelaysValue(lstPcRelay1, lstPcRelay2, lstPcRelay3, lstPcRelay4))
+        Else
+            SetData(GetPcBaseAddress() + 0, 255)
+        End If
+    End Sub
+
+    Private Sub spnPcCcNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnPcCcNum.ValueChanged
+        ' Assigning Value inside its own ValueChanged handler raises the event again whenever
+        ' NoCC32 changes the number. f is updated only after that correction, so it holds the last
+        ' accepted value.
+        sender.Value = NoCC32(CInt(sender.Value), f)
+        f = CInt(sender.Value)
+        SetData(GetPcBaseAddress() + 0, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnPcCcVal_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnPcCcVal.ValueChanged
+        SetData(GetPcBaseAddress() + 1, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnPcLib_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnPcLib.ValueChanged
+        SetData(GetPcBaseAddress() + 1, CByte(sender.Value))
+        ' The warning runs on every change, so a high book number is reported as soon as it is
+        ' entered.
+        LibMaxWarning(CByte(sender.Value))
+    End Sub
+#End Region
+
+#Region " Change Effect on Patch Change Tab "
+    Private Sub scrEffect_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scrEffect.ValueChanged
+        DisplayEffect()
+    End Sub
+
+    '** MFC7 (scrEffect.Value 1-22) Array position to be changed: 1-8 = FX1-FX8, 9-10 = Global Block X/Y, 11-21 = Bypass 1-11, 22 = Onboard Pedal **
+    Private Function GetFxBaseAddress() As Integer
+        Dim s As Integer = scrEffect.Value
+        ' Slots 9 and 10 are swapped here, so the order shown on screen differs from the order in
+        ' memory; the rest of the arithmetic uses the swapped slot.
+        If s = 9 Then s = 10 Else If s = 10 Then s = 9
+        If HAS_ONBOARD_PEDAL = True Then
+            ' Each slot takes 7 bytes. Channel A uses offsets 0-2 and channel B uses offsets 3-5.
+            ' Slots up to 13 come after address 7 (slot 5 gives 42). Later slots continue in a
+            ' second block at 922, so slot 14 gives 922 and slot 15 gives 929.
+            Return CInt(IIf(s <= 13, 7 + s * 7, 922 + (s - 14) * 7))
+        Else
+            ' Without the onboard pedal the second block starts one slot earlier, so slot 13 maps
+            ' to 922.
+            Return CInt(IIf(s <= 12, 7 + s * 7, 922 + (s - 13) * 7))
+        End If
+    End Function
+
+    Private Sub chkEffectCCaNum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCaNum.CheckedChanged
+        If sender.Checked Then
+            chkEffectLibraryA.Checked = False
+            SetData(GetFxBaseAddress() + 0, CByte(spnEffectCCaNum.Value))
+            SetData(GetFxBaseAddress() + 1, CByte(IIf(chkEffectCCaOff.Checked, spnEffectCCaOff.Value, 255)))
+            SetData(GetFxBaseAddress() + 2, CByte(IIf(chkEffectCCaOn.Checked, spnEffectCCaOn.Value, 255)))
+        Else
+            SetData(GetFxBaseAddress() + 0, 255)
+        End If
+        EnableEffectA()
+    End Sub
+
+    Private Sub chkEffectLibraryA_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectLibraryA.CheckedChanged
+        If sender.Checked Then
+            chkEffectCCaNum.Checked = False
+            SetData(GetFxBaseAddress() + 0, 129)
+            ' An unchecked Off/On book is stored as 0 here, whereas the CC path uses 255.
+            SetData(GetFxBaseAddress() + 1, CByte(IIf(chkEffectCCaOff.Checked, spnEffectLibOffA.Value, 0)))
+            SetData(GetFxBaseAddress() + 2, CByte(IIf(chkEffectCCaOn.Checked, spnEffectLibOnA.Value, 0)))
+            ' The warning checks the higher of the two book numbers, even when its Off or On box
+            ' is unchecked.
+            LibMaxWarning(HighestByte(CByte(spnEffectLibOffA.Value), CByte(spnEffectLibOnA.Value)))
+        Else
+            SetData(GetFxBaseAddress() + 0, 255)
+        End If
+        EnableEffectA()
+    End Sub
+
+    Private Sub EnableEffectA()
+        spnEffectCCaNum.Visible = chkEffectCCaNum.Checked
+        ' The Off/On boxes serve both CC and Library modes. Only their captions and the spinner
+        ' shown change between the two.
+        chkEffectCCaOff.Enabled = chkEffectCCaNum.Checked Or chkEffectLibraryA.Checked
+        spnEffectCCaOff.Enabled = chkEffectCCaNum.Checked And chkEffectCCaOff.Checked
+        spnEffectCCaOff.Visible = chkEffectCCaNum.Checked
+        chkEffectCCaOn.Enabled = chkEffectCCaNum.Checked Or chkEffectLibraryA.Checked
+        spnEffectCCaOn.Enabled = chkEffectCCaNum.Checked And chkEffectCCaOn.Checked
+        spnEffectCCaOn.Visible = chkEffectCCaNum.Checked
+        chkEffectCCaOff.Text = CStr(IIf(chkEffectLibraryA.Checked, "Off Book #", "Off Value"))
+        chkEffectCCaOn.Text = CStr(IIf(chkEffectLibraryA.Checked, "On Book #", "On Value"))
+        ' The book spinners appear only when bit 0 of byte 90 is set, even while Library is
+        ' selected.
+        spnEffectLibOffA.Visible = chkEffectLibraryA.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOffA.Enabled = chkEffectCCaOff.Checked
+        spnEffectLibOnA.Visible = chkEffectLibraryA.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOnA.Enabled = chkEffectCCaOn.Checked
+    End Sub
+
+    '** Can change On/Off status of Bypass Channel or Library Number channel A for effect CC message **
+    Private Sub chkEffectCCaOff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCaOff.CheckedChanged
+        spnEffectCCaOff.Enabled = chkEffectCCaNum.Checked And sender.Checked
+        spnEffectLibOffA.Enabled = chkEffectLibraryA.Checked And sender.Checked
+        ' When neither CC nor Library is selected, only the enabled states change and nothing is
+        ' written.
+        If chkEffectCCaNum.Checked Then
+            SetData(GetFxBaseAddress() + 1, CByte(IIf(sender.Checked, spnEffectCCaOff.Value, 255)))
+        ElseIf chkEffectLibraryA.Checked Then
+            SetData(GetFxBaseAddress() + 1, CByte(IIf(sender.Checked, spnEffectLibOffA.Value, 0)))
+        End If
+    End Sub
+
+    Private Sub chkEffectCCaOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCaOn.CheckedChanged
+        spnEffectCCaOn.Enabled = chkEffectCCaNum.Checked And sender.Checked
+        spnEffectLibOnA.Enabled = chkEffectLibraryA.Checked And sender.Checked
+        If chkEffectCCaNum.Checked Then
+            SetData(GetFxBaseAddress() + 2, CByte(IIf(sender.Checked, spnEffectCCaOn.Value, 255)))
+        ElseIf chkEffectLibraryA.Checked Then
+            SetData(GetFxBaseAddress() + 2, CByte(IIf(sender.Checked, spnEffectLibOnA.Value, 0)))
+        End If
+    End Sub
+
+    Private Sub chkEffectCCbNum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCbNum.CheckedChanged
+        If sender.Checked Then
+            chkEffectLibraryB.Checked = False
+            chkEffectCCbRelays.Checked = False
+            chkAFX3Block.Checked = False
+            ' Channel B keeps its marker at +3, so it can use CC, Library, relays or a block
+            ' toggle independently of channel A.
+            SetData(GetFxBaseAddress() + 3, CByte(spnEffectCCbNum.Value))
+            SetData(GetFxBaseAddress() + 4, CByte(IIf(chkEffectCCbOff.Checked, spnEffectCCbOff.Value, 255)))
+            SetData(GetFxBaseAddress() + 5, CByte(IIf(chkEffectCCbOn.Checked, spnEffectCCbOn.Value, 255)))
+        Else
+            SetData(GetFxBaseAddress() + 3, 255)
+        End If
+        EnableEffectB()
+    End Sub
+
+    Private Sub chkEffectLibraryB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectLibraryB.CheckedChanged
+        If sender.Checked Then
+            chkEffectCCbNum.Checked = False
+            chkEffectCCbRelays.Checked = False
+            chkAFX3Block.Checked = False
+            SetData(GetFxBaseAddress() + 3, 129)
+            SetData(GetFxBaseAddress() + 4, CByte(IIf(chkEffectCCbOff.Checked, spnEffectLibOffB.Value, 0)))
+            SetData(GetFxBaseAddress() + 5, CByte(IIf(chkEffectCCbOn.Checked, spnEffectLibOnB.Value, 0)))
+            LibMaxWarning(HighestByte(CByte(spnEffectLibOffB.Value), CByte(spnEffectLibOnB.Value)))
+        Else
+            SetData(GetFxBaseAddress() + 3, 255)
+        End If
+        EnableEffectB()
+    End Sub
+
+    Private Sub chkEffectCCbRelays_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCbRelays.CheckedChanged
+        If sender.Checked Then
+            chkEffectCCbNum.Checked = False
+            chkEffectLibraryB.Checked = False
+            chkAFX3Block.Checked = False
+            SetData(GetFxBaseAddress() + 3, 128)
+            ' ShowEffectRelays receives the slot base and reads the relay states for this slot.
+            ' The byte at +3 already marks the slot as relays before it runs.
+            ShowEffectRelays(GetFxBaseAddress())
+        Else
+            SetData(GetFxBaseAddress() + 3, 255)
+        End If
+        EnableEffectB()
+    End Sub
+
+    Private Sub chkAFX3Block_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAFX3Block.CheckedChanged
+        If sender.Checked Then
+            chkEffectCCbNum.Checked = False
+            chkEffectLibraryB.Checked = False
+            chkEffectCCbRelays.Checked = False
+            SetData(GetFxBaseAddress() + 3, 130)
+            ' The block index is split into two 7-bit MIDI data bytes. Index 200 is stored as 72
+            ' in +4 and 1 in +5.
+            SetData(GetFxBaseAddress() + 4, CByte(lstAFX3Block.SelectedIndex Mod 128))
+            SetData(GetFxBaseAddress() + 5, CByte(lstAFX3Block.SelectedIndex \ 128))
+        Else
+            SetData(GetFxBaseAddress() + 3, 255)
+        End If
+        EnableEffectB()
+    End Sub
+
+    Private Sub EnableEffectB()
+        spnEffectCCbNum.Visible = chkEffectCCbNum.Checked
+        chkEffectCCbOff.Enabled = chkEffectCCbNum.Checked Or chkEffectLibraryB.Checked
+        spnEffectCCbOff.Enabled = chkEffectCCbNum.Checked And chkEffectCCbOff.Checked
+        spnEffectCCbOff.Visible = chkEffectCCbNum.Checked
+        chkEffectCCbOn.Enabled = chkEffectCCbNum.Checked Or chkEffectLibraryB.Checked
+        spnEffectCCbOn.Enabled = chkEffectCCbNum.Checked And chkEffectCCbOn.Checked
+        spnEffectCCbOn.Visible = chkEffectCCbNum.Checked
+        chkEffectCCbOff.Text = CStr(IIf(chkEffectLibraryB.Checked, "Off Book #", "Off Value"))
+        chkEffectCCbOn.Text = CStr(IIf(chkEffectLibraryB.Checked, "On Book #", "On Value"))
+        spnEffectLibOffB.Visible = chkEffectLibraryB.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOffB.Enabled = chkEffectCCbOff.Checked
+        spnEffectLibOnB.Visible = chkEffectLibraryB.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOnB.Enabled = chkEffectCCbOn.Checked
+        grpEffectRelays.Visible = chkEffectCCbRelays.Checked
+        lstAFX3Block.Enabled = chkAFX3Block.Checked
+    End Sub
+
+    Private Sub chkEffectCCbOff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCbOff.CheckedChanged
+        spnEffectCCbOff.Enabled = chkEffectCCbNum.Checked And sender.Checked
+        spnEffectLibOffB.Enabled = chkEffectLibraryB.Checked And sender.Checked
+        If chkEffectCCbNum.Checked Then
+            SetData(GetFxBaseAddress() + 4, CByte(IIf(sender.Checked, spnEffectCCbOff.Value, 255)))
+        ElseIf chkEffectLibraryB.Checked Then
+            SetData(GetFxBaseAddress() + 4, CByte(IIf(sender.Checked, spnEffectLibOffB.Value, 0)))
+        End If
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkPcLib As System.Windows.Forms.CheckBox
+    Friend WithEvents spnPcLib As System.Windows.Forms.NumericUpDown
+    Friend WithEvents labPatchSet As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents scrPatchChange As System.Windows.Forms.HScrollBar
+    Friend WithEvents lstMeGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents labMeGroup As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents tabOverrides As System.Windows.Forms.TabPage
+    Friend WithEvents labOverrides As System.Windows.Forms.Label
+    Friend WithEvents labOvrOverrides As System.Windows.Forms.Label
+    Friend WithEvents labOvrPatches As System.Windows.Forms.Label
+    Friend WithEvents lstOvrOverrides As System.Windows.Forms.ListBox
+    Friend WithEvents lstOvrPatches As System.Windows.Forms.ListBox
+    Friend WithEvents butOvrEdit As System.Windows.Forms.Button
+    Friend WithEvents butOvrMoveNext As System.Windows.Forms.Button
+    Friend WithEvents butOvrMovePrev As System.Windows.Forms.Button
+    Friend WithEvents butOvrDelete As System.Windows.Forms.Button
+    Friend WithEvents butOvrAdd As System.Windows.Forms.Button
+    Friend WithEvents scrOverride As System.Windows.Forms.HScrollBar
+    Friend WithEvents labOvrFree As System.Windows.Forms.Label
+    Friend WithEvents lstFxFswType As System.Windows.Forms.ComboBox
+    Friend WithEvents labFswType As System.Windows.Forms.Label
+    Friend WithEvents mnuFileMru0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileMru1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileMru2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileMru5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileMru3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileMru4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabLibrary As System.Windows.Forms.TabPage
+    Friend WithEvents labLibFree As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents butLibEdit As System.Windows.Forms.Button
+    Friend WithEvents butLibMoveNext As System.Windows.Forms.Button
+    Friend WithEvents butLibMovePrev As System.Windows.Forms.Button
+    Friend WithEvents butLibDelete As System.Windows.Forms.Button
+    Friend WithEvents butLibAdd As System.Windows.Forms.Button
+    Friend WithEvents scrLibrary As System.Windows.Forms.HScrollBar
+    Friend WithEvents labLibNow As System.Windows.Forms.Label
+    Friend WithEvents spnEffectLibOnB As System.Windows.Forms.NumericUpDown
+    Friend WithEvents spnEffectLibOffB As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkEffectLibraryB As System.Windows.Forms.CheckBox
+    Friend WithEvents labEffectName As System.Windows.Forms.Label
+    Friend WithEvents txtEffectName As System.Windows.Forms.TextBox
+    Friend WithEvents grpPedals As System.Windows.Forms.GroupBox
+    Friend WithEvents tabMFCPatch As System.Windows.Forms.TabPage
+    Friend WithEvents cmbPatchDisplay As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents chkSavePatchFx As System.Windows.Forms.CheckBox
+    Friend WithEvents labFxAbbrev As System.Windows.Forms.Label
+    Friend WithEvents labPedalXReset As System.Windows.Forms.Label
+    Friend WithEvents labPedalInfo As System.Windows.Forms.Label
+    Friend WithEvents labPedResetY As System.Windows.Forms.Label
+    Friend WithEvents chkPedCcDisableY As System.Windows.Forms.CheckBox
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents labFsw02b As System.Windows.Forms.Label
+    Friend WithEvents labFsw02a As System.Windows.Forms.Label
+    Friend WithEvents butFsw02 As System.Windows.Forms.Button
+    Friend WithEvents labFsw01b As System.Windows.Forms.Label
+    Friend WithEvents labFsw01a As System.Windows.Forms.Label
+    Friend WithEvents butFsw01 As System.Windows.Forms.Button
+    Friend WithEvents labBody As System.Windows.Forms.Label
+    Friend WithEvents mnuFsw As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuFswPatch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswPatch9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFsw2ndPatch9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffect9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswEffectSep0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFswEffectTap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFswMainSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabFswPage As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+End Class
