@@ -227,6 +227,10 @@ Module Module1
     '--Alphanumeric Data for User Friendliness
     Public Const ePageNames = ConfigMax + 1
     Public Const BYTES_PER_PAGE_NAME = 5
+    Public Const END_FSW = ePageNames
+    Public Const MAX_PAGE_NAME = BYTES_PER_PAGE_NAME
+    Public Const PAGEBANK_SELECT = cTapTarget 'bits 4-7 flag which pages have a bank
+    Public Const PAGEBANK = dPageBankIndex
     Public Const eBankNames = ePageNames + BYTES_PER_PAGE_NAME * 4
     Public Const BYTES_PER_BANK_NAME = 9
     Public Const eFxName = eBankNames + BYTES_PER_BANK_NAME * 16

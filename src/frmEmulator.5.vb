@@ -247,6 +247,72 @@ Partial Public Class frmEmulator
         If (CInt(Not bShowPage And ((Data(97) And &H7) <> 0)) And (Data(90) And 1)) Then ShowPage(((Data(97) And &H7) - 1) And 3)
         ShowAll()
     End Sub
+    ' Sends what a patch change sends, in the order frmPcEvents shows: the patch's program first,
+    ' then the four events in the order that Data(457) holds, then the pedal and heel resets.
+    Private Sub SendPatchMessages(bSendMidi As Boolean, SendNewPatches() As Byte, bSendUpDown As Boolean)
+        Dim i, p, s, flags As Integer
+        Dim pnum As Byte = CByte(Data(130 + PatchNow) And &H7F) ' bit 7 is FX9's default state
+        Dim strPedal As String
+
+        ' FIRST: the patch's program
+        If Actual(3) = &H81 Then
+            SendLibMsg(pnum + 1)
+        ElseIf Actual(3) = &H83 Then
+            SendAndShowCC(Actual(4), pnum, "Patch")
+        Else
+            If Actual(3) < &H80 Then SendAndShowCC(0, Actual(3), "Bank MSB")
+            If Actual(4) < &H80 Then SendAndShowCC(32, Actual(4), "Bank LSB")
+            SendAndShowPC(pnum)
+        End If
+
+        For s = 0 To 3
+            Select Case (Data(457) >> (2 * s)) And 3
+                Case 0 ' Pause
+                    If Data(450) > 0 Then
+                        AddTextRTF("", "(Pause " & Plural(Data(450), "millisecond", "s") & ")")
+                        Threading.Thread.Sleep(Data(450))
+                    End If
+                Case 1 ' Steppers, then the patch CC/Library/Relay message
+                    For i = 0 To DEF_UPDOWN_COUNT - 1
+                        If bSendUpDown Or ((Data(97) >> (4 + i)) And 1) Then SendAndShowCC(Data(535 + 4 * i), UpDown(i, 0), "Stepper " & (i + 1).ToString)
+                    Next
+                    SendAndShowCC(Actual(5), Actual(6), "Patch CC")
+                Case 2 ' Effect resets
+                    For i = 0 To 8
+                        If HasFx(CByte(i)) And (bSendMidi Or SendNewPatches(i) = 1 Or (Actual(13 + 7 * i) And &H8) <> 0) Then SendFxCc(i)
+                    Next
+                Case 3 ' Tap FX and tempo
+                    If FxNow(9) Then
+                        SendFxCc(9)
+                    ElseIf HasFx(9) And (Actual(13 + 7 * 9) And &H8) <> 0 Then
+                        SendFxCc(9)
+                        TapCount = 0
+                    End If
+            End Select
+        Next
+
+        ' LAST: pedal and heel resets
+        For p = 0 To IIf(HAS_ONBOARD_PEDAL, 2, 1)
+            If Not IsPedalBS2(p) Then
+                flags = Actual(119 + 5 * p)
+                strPedal = "Pedal " & (p + IIf(HAS_ONBOARD_PEDAL, 0, 1)).ToString
+                If IsPedalY(p) Then
+                    If flags And &H10 Then
+                        SendAndShowCC(Actual(117 + 5 * p), Actual(118 + 5 * p), strPedal & "Y Reset")
+                    ElseIf flags And &H20 Then
+                        SendAndShowCC(Actual(117 + 5 * p), PedalNow(p), strPedal & "Y")
+                    End If
+                ElseIf flags And 1 Then
+                    SendAndShowCC(Actual(115 + 5 * p), Actual(116 + 5 * p), strPedal & "X Reset")
+                    SetHeelFx(p, Actual(116 + 5 * p))
+                ElseIf flags And 2 Then
+                    SendAndShowCC(Actual(115 + 5 * p), PedalNow(p), strPedal & "X")
+                    SetHeelFx(p, PedalNow(p))
+                End If
+            End If
+        Next
+        EnablePedals()
+    End Sub
     Private Function HasFx(ind As Byte, Optional CheckState As Int32 = 0) As Boolean
         ' CheckState: 0 = any, 1 off, 2 on
         HasFx = False

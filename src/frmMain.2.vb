@@ -24,13 +24,6 @@ Partial Public Class frmMain
         Application.AddMessageFilter(Me) 'Keyboard presses on main screen will clear error messages
     End Sub
     ''' <summary>
-    ''' These are the standard Win32 message codes for WM_KEYDOWN (0x100), WM_LBUTTONDOWN (0x201)
-    ''' and WM_RBUTTONDOWN (0x204).
-    ''' </summary>
-    Private Const WM_KEYDOWN As Integer = 256
-    Private Const WM_LBUTTONDOWN As Integer = 513
-    Private Const WM_RBUTTONDOWN As Integer = 516
-    ''' <summary>
     ''' Removes the filter so the application stops calling into this form, and its label, once the
     ''' form is closed.
     ''' </summary>

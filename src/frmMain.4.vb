@@ -263,6 +263,26 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub SetMidiPcRange(bReload As Boolean)
+
+        ' Set the MIDI PC number range for the shown patch's type, and show its number again if asked
+        Dim intBase As Integer
+        Dim bOldSetData As Boolean = bSetData
+
+        Select Case GetPatchType(scrPatchNum.Value)
+            Case 129 : intBase = 1
+            Case 131 : intBase = 0
+            Case Else : intBase = IIf(chkPatchBase1.Checked, 1, 0)
+        End Select
+
+        bSetData = False
+        spnMidiPC.Maximum = intBase + 127
+        spnMidiPC.Minimum = intBase
+        If bReload Then spnMidiPC.Value = (Data(130 + scrPatchNum.Value) And &H7F) + intBase
+        bSetData = bOldSetData
+
+    End Sub
+
     Private Sub DisplayPatchChange()
 
         ' Display the patch changes

@@ -167,6 +167,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private f As Integer
     Private Sub spnPcCcNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnPcCcNum.ValueChanged
         ' Assigning Value inside its own ValueChanged handler raises the event again whenever
         ' NoCC32 changes the number. f is updated only after that correction, so it holds the last

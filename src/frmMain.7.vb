@@ -3,8 +3,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Implements IMessageFilter
 
-    Const WM_KEYDOWN As Integer = &H100
-
     Private Sub OpenFileNow()
         Dim strInputLine As String
         Dim LibAddr As Integer
