@@ -374,4 +374,345 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region " Change MIDI Tab "
+    '** scrMIDI.Value 0 = default MIDI settings at Data(2..4), 1-7 = MIDI override n at 851+(n-1)*3 **
+    Private Function GetMidiBaseAddress() As Integer
+        Return CInt(IIf(scrMIDI.Value = 0, 2, 851 + (scrMIDI.Value - 1) * 3))
+    End Function
+
+    Private Sub scrMIDI_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scrMIDI.ValueChanged
+        If sender.Value = 0 Then
+            labMIDI.Text = "Default"
+        Else
+            labMIDI.Text = "MIDI Override " & sender.Value.ToString
+        End If
+        DisplayMIDI()
+    End Sub
+
+    Private Sub spnMidiChan_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnMidiChan.ValueChanged
+        ' The channel is the low nibble; the high bits of the byte hold other settings.
+        SetDataMask(GetMidiBaseAddress(), &HF, CByte(sender.Value - 1))
+    End Sub
+
+    Private Sub optMidi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMidiPC.CheckedChanged, optMidiLib.CheckedChanged, optMidiCC.CheckedChanged
+        ' The button being unchecked raises this too, and writes nothing.
+        If Not sender.Checked Then Exit Sub
+        If sender Is optMidiLib Then
+            SetData(GetMidiBaseAddress() + 1, 129)
+        ElseIf sender Is optMidiCC Then
+            SetData(GetMidiBaseAddress() + 1, 131)
+            SetData(GetMidiBaseAddress() + 2, CByte(spnMidiLSB.Value))
+        Else
+            SetData(GetMidiBaseAddress() + 1, CByte(IIf(chkMidiMSB.Checked, spnMidiMSB.Value, 255)))
+            SetData(GetMidiBaseAddress() + 2, CByte(IIf(chkMidiLSB.Checked, spnMidiLSB.Value, 255)))
+        End If
+        ' PC shows the bank MSB and LSB, CC shows its CC number in the LSB spinner, Library neither.
+        chkMidiMSB.Visible = optMidiPC.Checked
+        spnMidiMSB.Visible = optMidiPC.Checked
+        chkMidiLSB.Visible = optMidiPC.Checked
+        spnMidiLSB.Visible = Not optMidiLib.Checked
+        spnMidiLSB.Enabled = optMidiCC.Checked Or chkMidiLSB.Checked
+        labInfoCC.Visible = optMidiCC.Checked
+        labMidiCcNum.Visible = optMidiCC.Checked
+        ' The patches' numbers follow the type; while settings are shown, ShowSettings does this.
+        If bSetData Then DisplayPatchBank()
+    End Sub
+
+    Private Sub chkMidiMSB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMidiMSB.CheckedChanged
+        If optMidiPC.Checked Then SetData(GetMidiBaseAddress() + 1, CByte(IIf(sender.Checked, spnMidiMSB.Value, 255)))
+        spnMidiMSB.Enabled = sender.Checked
+    End Sub
+
+    Private Sub chkMidiLSB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMidiLSB.CheckedChanged
+        If optMidiPC.Checked Then
+            SetData(GetMidiBaseAddress() + 2, CByte(IIf(sender.Checked, spnMidiLSB.Value, 255)))
+            spnMidiLSB.Enabled = sender.Checked
+        End If
+    End Sub
+
+    Private Sub spnMidiMSB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnMidiMSB.ValueChanged
+        If optMidiPC.Checked And chkMidiMSB.Checked Then SetData(GetMidiBaseAddress() + 1, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnMidiLSB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnMidiLSB.ValueChanged
+        Static l As Integer
+        If optMidiCC.Checked Then
+            ' Here it is the patches' CC number, which skips CC 32 as the other CC spinners do.
+            sender.Value = NoCC32(sender.Value, l)
+            l = sender.Value
+            SetData(GetMidiBaseAddress() + 2, CByte(sender.Value))
+        ElseIf optMidiPC.Checked And chkMidiLSB.Checked Then
+            SetData(GetMidiBaseAddress() + 2, CByte(sender.Value))
+        End If
+    End Sub
+
+    Private Sub chkMfcFlags_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBankProgChange.CheckedChanged, chkBacktrackFx.CheckedChanged, chkBacktrackBank.CheckedChanged, chkToggleMomentary.CheckedChanged, chkAllowPcReset.CheckedChanged, chkAxeFxSceneName.CheckedChanged, chkBacktrackPedals.CheckedChanged
+        ' Flags in Data(90); bit 0 is the mode bit. Allowing a PC reset is stored as the bit clear.
+        If sender Is chkBankProgChange Then
+            SetDataBit(&H2, sender.Checked, 90)
+        ElseIf sender Is chkBacktrackFx Then
+            SetDataBit(&H4, sender.Checked, 90)
+        ElseIf sender Is chkBacktrackBank Then
+            SetDataBit(&H8, sender.Checked, 90)
+        ElseIf sender Is chkToggleMomentary Then
+            SetDataBit(&H10, sender.Checked, 90)
+        ElseIf sender Is chkAllowPcReset Then
+            SetDataBit(&H20, Not sender.Checked, 90)
+        ElseIf sender Is chkAxeFxSceneName Then
+            SetDataBit(&H40, sender.Checked, 90)
+            PatchAndSceneNames(sender)
+        Else
+            SetDataBit(&H80, sender.Checked, 90)
+        End If
+    End Sub
+
+    Private Sub chkAxeFx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAxeFxTuner.CheckedChanged, chkAxeFxTempoBT.CheckedChanged, chkAxeFxTempoTap.CheckedChanged, chkAxeFxPatchName.CheckedChanged, chkAxeFxBlocks.CheckedChanged
+        ' Axe-Fx flags in Data(456); the low 3 bits hold the model.
+        If sender Is chkAxeFxTuner Then
+            SetDataBit(&H80, sender.Checked, 456)
+        ElseIf sender Is chkAxeFxTempoBT Then
+            SetDataBit(&H40, sender.Checked, 456)
+        ElseIf sender Is chkAxeFxTempoTap Then
+            SetDataBit(&H20, sender.Checked, 456)
+        ElseIf sender Is chkAxeFxPatchName Then
+            SetDataBit(&H10, sender.Checked, 456)
+            PatchAndSceneNames(sender)
+        Else
+            SetDataBit(&H8, sender.Checked, 456)
+        End If
+    End Sub
+
+    Private Sub PatchAndSceneNames(chk As CheckBox)
+        ' Both names at once: advanced mode warns what the MFC then shows, basic mode keeps the one
+        ' just chosen.
+        If Not (bSetData And chkAxeFxPatchName.Checked And chkAxeFxSceneName.Checked) Then Exit Sub
+        If cmbMode.SelectedIndex = 1 Then
+            ShowPatchAndSceneWarning()
+        ElseIf chk Is chkAxeFxPatchName Then
+            chkAxeFxSceneName.Checked = False
+        Else
+            chkAxeFxPatchName.Checked = False
+        End If
+    End Sub
+
+    Private Sub lstAxeFxModel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAxeFxModel.SelectedIndexChanged
+        SetDataMask(456, &H7, CByte(sender.SelectedIndex))
+        ' Scene names and blocks come from the Axe-Fx III only.
+        chkAxeFxSceneName.Enabled = sender.SelectedIndex = 3
+        AFX3BlockVisible()
+    End Sub
+#End Region
+
+#Region " Change MFC Patches Tab "
+    Private Sub scrPatchNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scrPatchNum.ValueChanged
+        labPatch.Text = "Patch " & MfcPatch(sender.Value)
+        labBankName.Text = "Bank " & BankLetter(sender.Value \ 10) & " Name:"
+        DisplayPatchBank()
+    End Sub
+
+    Private Sub txtBankName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBankName.TextChanged
+        ' SetBankName writes Data itself (keeping bit 7 of each byte), so writes are held back here
+        ' while the settings are being shown.
+        If bSetData Then
+            SetBankName(scrPatchNum.Value \ 10, txtBankName.Text)
+            SetDirtyState(True)
+            SetFswMenus()
+            WarnInconsistentChar(txtBankName.Text)
+        End If
+    End Sub
+
+    Private Sub chkPatchF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPatchF1.CheckedChanged, chkPatchF2.CheckedChanged, chkPatchF3.CheckedChanged, chkPatchF4.CheckedChanged, chkPatchF5.CheckedChanged, chkPatchF6.CheckedChanged, chkPatchF7.CheckedChanged, chkPatchF8.CheckedChanged, chkPatchF9.CheckedChanged
+        ' FX1-FX8 start states are the bits of Data(290 + patch); FX9's is bit 7 of its program.
+        Dim n As Integer = CInt(Strings.Right(sender.Name, 1))
+        If n = 9 Then
+            SetDataBit(&H80, sender.Checked, 130 + scrPatchNum.Value)
+        Else
+            SetDataBit(CByte(1 << (n - 1)), sender.Checked, 290 + scrPatchNum.Value)
+        End If
+    End Sub
+
+    Private Sub spnMidiPC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnMidiPC.ValueChanged
+        ' Stored 0-based in the low 7 bits (bit 7 is FX9's); books count from 1, and program
+        ' numbers from 1 when patch numbering starts at 1.
+        Dim intOffset As Integer
+        Select Case GetPatchType(scrPatchNum.Value)
+            Case 129
+                intOffset = 1
+                LibMaxWarning(CByte(sender.Value))
+            Case 131
+                intOffset = 0
+            Case Else
+                intOffset = IIf(chkPatchBase1.Checked, 1, 0)
+        End Select
+        SetDataMask(130 + scrPatchNum.Value, &H7F, CByte(sender.Value - intOffset))
+    End Sub
+
+    Private Sub chkPatchBase1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPatchBase1.CheckedChanged
+        SetDataBit(&H10, sender.Checked, 2)
+        SetMidiPcRange(True)
+    End Sub
+
+    Private Sub cmbPatchDisplay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPatchDisplay.SelectedIndexChanged
+        SetDataMask(2, &HC0, CByte(sender.SelectedIndex << 6))
+    End Sub
+
+    Private Sub lstBankMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstBankMin.SelectedIndexChanged
+        SetDataMask(534, &HF, CByte(sender.SelectedIndex))
+    End Sub
+
+    Private Sub lstBankMax_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstBankMax.SelectedIndexChanged
+        SetDataMask(534, &HF0, CByte((sender.SelectedIndex + 1) << 4))
+    End Sub
+
+    Private Sub chkPatchRange_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPatchRange.CheckedChanged
+        lstPatchMin.Visible = sender.Checked
+        lstPatchMax.Visible = sender.Checked
+        labPatchMin.Visible = sender.Checked
+        labPatchMax.Visible = sender.Checked
+        ' 0 means no range; else the high nibble is the last patch + 1 and the low nibble the first.
+        SetData(104, CByte(IIf(sender.Checked, ((lstPatchMax.SelectedIndex + 1) << 4) Or lstPatchMin.SelectedIndex, 0)))
+    End Sub
+
+    Private Sub lstPatchMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPatchMin.SelectedIndexChanged
+        If chkPatchRange.Checked Then SetDataMask(104, &HF, CByte(sender.SelectedIndex))
+    End Sub
+
+    Private Sub lstPatchMax_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPatchMax.SelectedIndexChanged
+        If chkPatchRange.Checked Then SetDataMask(104, &HF0, CByte((sender.SelectedIndex + 1) << 4))
+    End Sub
+
+    Private Sub chkSavePatchFx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSavePatchFx.CheckedChanged
+        ' No Data byte: SaveFile reads the box. The group it was moved out of shows only while the
+        ' programs and effects are saved.
+        grpProgAndFx.Visible = sender.Checked
+        If bSetData Then SetDirtyState(True)
+    End Sub
+#End Region
+
+#Region " Change Effects Tab "
+    ''' <summary>
+    ''' The name and abbreviation slot of the effect shown: effects 1-9 and tap effects use 0-9,
+    ''' overrides 10 on.
+    ''' </summary>
+    Private Function GetFxNameIndex() As Integer
+        Dim s As Integer = scrEffect.Value
+        If s = 9 Then s = 10 Else If s = 10 Then s = 9
+        Return CInt(IIf(s <= 9, s, s - IIf(HAS_ONBOARD_PEDAL, 14, 13) + 10))
+    End Function
+
+    Private Sub chkEffectCCbOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectCCbOn.CheckedChanged
+        spnEffectCCbOn.Enabled = chkEffectCCbNum.Checked And sender.Checked
+        spnEffectLibOnB.Enabled = chkEffectLibraryB.Checked And sender.Checked
+        If chkEffectCCbNum.Checked Then
+            SetData(GetFxBaseAddress() + 5, CByte(IIf(sender.Checked, spnEffectCCbOn.Value, 255)))
+        ElseIf chkEffectLibraryB.Checked Then
+            SetData(GetFxBaseAddress() + 5, CByte(IIf(sender.Checked, spnEffectLibOnB.Value, 0)))
+        End If
+    End Sub
+
+    Private Sub spnEffectCCaNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCaNum.ValueChanged
+        Static l As Integer
+        sender.Value = NoCC32(sender.Value, l)
+        l = sender.Value
+        If chkEffectCCaNum.Checked Then SetData(GetFxBaseAddress() + 0, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectCCbNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCbNum.ValueChanged
+        Static l As Integer
+        sender.Value = NoCC32(sender.Value, l)
+        l = sender.Value
+        If chkEffectCCbNum.Checked Then SetData(GetFxBaseAddress() + 3, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectCCaOff_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCaOff.ValueChanged
+        If chkEffectCCaNum.Checked And chkEffectCCaOff.Checked Then SetData(GetFxBaseAddress() + 1, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectCCaOn_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCaOn.ValueChanged
+        If chkEffectCCaNum.Checked And chkEffectCCaOn.Checked Then SetData(GetFxBaseAddress() + 2, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectCCbOff_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCbOff.ValueChanged
+        If chkEffectCCbNum.Checked And chkEffectCCbOff.Checked Then SetData(GetFxBaseAddress() + 4, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectCCbOn_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCbOn.ValueChanged
+        If chkEffectCCbNum.Checked And chkEffectCCbOn.Checked Then SetData(GetFxBaseAddress() + 5, CByte(sender.Value))
+    End Sub
+
+    Private Sub spnEffectLibA_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectLibOffA.ValueChanged, spnEffectLibOnA.ValueChanged
+        Dim bOff As Boolean = sender Is spnEffectLibOffA
+        If chkEffectLibraryA.Checked And IIf(bOff, chkEffectCCaOff, chkEffectCCaOn).Checked Then
+            SetData(GetFxBaseAddress() + IIf(bOff, 1, 2), CByte(sender.Value))
+            LibMaxWarning(CByte(sender.Value))
+        End If
+    End Sub
+
+    Private Sub spnEffectLibB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectLibOffB.ValueChanged, spnEffectLibOnB.ValueChanged
+        Dim bOff As Boolean = sender Is spnEffectLibOffB
+        If chkEffectLibraryB.Checked And IIf(bOff, chkEffectCCbOff, chkEffectCCbOn).Checked Then
+            SetData(GetFxBaseAddress() + IIf(bOff, 4, 5), CByte(sender.Value))
+            LibMaxWarning(CByte(sender.Value))
+        End If
+    End Sub
+
+    Private Sub lstFxOffRelay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFxOffRelay1.SelectedIndexChanged, lstFxOffRelay2.SelectedIndexChanged, lstFxOffRelay3.SelectedIndexChanged, lstFxOffRelay4.SelectedIndexChanged
+        If chkEffectCCbRelays.Checked Then SetData(GetFxBaseAddress() + 4, GetRelaysValue(lstFxOffRelay1, lstFxOffRelay2, lstFxOffRelay3, lstFxOffRelay4))
+    End Sub
+
+    Private Sub lstFxOnRelay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFxOnRelay1.SelectedIndexChanged, lstFxOnRelay2.SelectedIndexChanged, lstFxOnRelay3.SelectedIndexChanged, lstFxOnRelay4.SelectedIndexChanged
+        If chkEffectCCbRelays.Checked Then SetData(GetFxBaseAddress() + 5, GetRelaysValue(lstFxOnRelay1, lstFxOnRelay2, lstFxOnRelay3, lstFxOnRelay4))
+    End Sub
+
+    Private Sub lstAFX3Block_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAFX3Block.SelectedIndexChanged
+        If chkAFX3Block.Checked Then
+            SetData(GetFxBaseAddress() + 4, CByte(sender.SelectedIndex Mod 128))
+            SetData(GetFxBaseAddress() + 5, CByte(sender.SelectedIndex \ 128))
+        End If
+    End Sub
+
+    Private Sub lstFxFswType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFxFswType.SelectedIndexChanged
+        SetDataMask(GetFxBaseAddress() + 6, &H30, CByte(sender.SelectedIndex << 4))
+    End Sub
+
+    Private Sub lstMeGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMeGroup.SelectedIndexChanged
+        SetDataMask(GetFxBaseAddress() + 6, &H7, CByte(sender.SelectedIndex))
+    End Sub
+
+    Private Sub lstPedalXY_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPedalXY.SelectedIndexChanged
+        SetDataMask(GetFxBaseAddress() + 6, &HC0, CByte(sender.SelectedIndex << 6))
+    End Sub
+
+    Private Sub chkEffectSendAfterPC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEffectSendAfterPC.CheckedChanged
+        SetDataBit(&H8, sender.Checked, GetFxBaseAddress() + 6)
+    End Sub
+
+    Private Sub lstTapCount_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTapCount.SelectedIndexChanged
+        ' Bits 4-7 of Data(83) are the page bank flags.
+        SetDataMask(83, &H3, CByte(sender.SelectedIndex))
+    End Sub
+
+    Private Sub txtEffectName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEffectName.TextChanged
+        If bSetData Then
+            SetFxName(GetFxNameIndex(), txtEffectName.Text)
+            SetDirtyState(True)
+            SetFswMenus()
+            WarnInconsistentChar(txtEffectName.Text)
+        End If
+    End Sub
+
+    Private Sub lstFxAbbrev_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFxAbbrev.SelectedIndexChanged
+        If bSetData Then
+            SetFxAbbrev(GetFxNameIndex(), lstFxAbbrev.Text)
+            SetDirtyState(True)
+        End If
+    End Sub
+
+    Private Sub labHeelInfo_Click(sender As Object, e As EventArgs) Handles labHeelInfo.Click
+        Dim strTemp As String = "A heel effect follows the pedal's X position."
+        strTemp &= "  Moving the pedal off the heel sends the 'on' values set here, and moving it back to the heel sends the 'off' values."
+        MessageBox.Show(strTemp, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
 End Class

@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Implements IMessageFilter
 
-    Private Sub ShowAFX3BlockInfo()
+    Private Sub ShowAFX3BlockInfo() Handles labAFX3Block.Click
         Dim strTemp As String = ""
         If chkAxeFxBlocks.Checked = False Then
             strTemp &= "To use Axe-FX III Blocks, check 'Get Axe-FX Blocks' on the MIDI tab." & vbLf & vbLf
