@@ -74,6 +74,11 @@ Friend Module Ui
         GetType(Control).GetMethod("OnMouseUp", AnyMember).Invoke(c, {e})
     End Sub
 
+    ''' <summary>Raises a click on a control that has no PerformClick, such as a label.</summary>
+    Public Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", AnyMember).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Raises a key press on a form, as the keyboard does.</summary>
     Public Sub Key(f As Form, k As Keys)
         GetType(Control).GetMethod("OnKeyDown", AnyMember).Invoke(f, {New KeyEventArgs(k)})
