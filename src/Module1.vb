@@ -668,6 +668,7 @@ Module Module1
         For i = 0 To OverrideMax
             Actual(i) = Data(i)
         Next
+        Array.Clear(OvrSummary, 0, OvrSummary.Length)
         For i = 0 To Data(dOvrCount) - 1
             patch = False
             hdr = TmpOvrHeader(i)
@@ -731,14 +732,14 @@ Module Module1
                         For v = 0 To BYTES_PER_FX - 1
                             Actual(cFx1CCaNum + v + BYTES_PER_FX * 2 * j) = Data(eOvrFX + (flg - 1) * BYTES_PER_FX + v)
                         Next
-                        Actual(cFxAbbrev + j * 2) = Data(eOvrFxAbbrev + flg - 1)
+                        If j * 2 <= 9 Then Actual(cFxAbbrev + j * 2) = Data(eOvrFxAbbrev + flg - 1)
                     End If
                     flg = OvrSummary(j) >> 4 And &HF
                     If flg Then
                         For v = 0 To BYTES_PER_FX - 1
                             Actual(cFx1CCaNum + v + BYTES_PER_FX * (2 * j + 1)) = Data(eOvrFX + (flg - 1) * BYTES_PER_FX + v)
                         Next
-                        Actual(cFxAbbrev + j * 2 + 1) = Data(eOvrFxAbbrev + flg - 1)
+                        If j * 2 + 1 <= 9 Then Actual(cFxAbbrev + j * 2 + 1) = Data(eOvrFxAbbrev + flg - 1)
                     End If
                 Next
                 ' Byte 7 holds a 2-bit override pedal number for each of the three pedals, and 0

@@ -398,9 +398,9 @@ Partial Public Class frmEmulator
                      Case FswActionType.Control
                         ' lab2's colour is set only for the ranges listed. Other values keep
                         ' whatever BackColor it last had.
-                        If iSwDataAfx >= 56 And iSwDataAfx <= 60 Then
+                        If iSwDataAfx >= 53 And iSwDataAfx <= 60 Then
                            lab2.BackColor = clrPage
-                        ElseIf iSwDataAfx < 56 Then
+                        ElseIf iSwDataAfx < 53 Then
                            lab2.BackColor = clrBankOff
                         End If
                   End Select

@@ -137,7 +137,7 @@ Partial Public Class frmEmulator
                 Else
                     ' The number counts across banks of 128. Data 5, bank 2 and sbc 1 give 5 + 256
                     ' + 1 = 262.
-                    labLcd2.Text = "Axe-FX " & Strings.Right("00" & (Data(130 + PatchNow) + (Actual(3) * &H80) + sbc).ToString, 3) & " " & Strings.Right(labLcd2.Text, 5)
+                    labLcd2.Text = "Axe-FX " & Strings.Right("00" & ((Data(130 + PatchNow) And &H7F) + (Actual(3) * &H80) + sbc).ToString, 3) & " " & Strings.Right(labLcd2.Text, 5)
                 End If
             Else
                 labLcd2.Text = "Patch " & MfcPatch(PatchNow) & "   " & Strings.Right(labLcd2.Text, 5)
@@ -161,7 +161,7 @@ Partial Public Class frmEmulator
         Dim v As Integer
         Dim cktx As Boolean = False
         If ind <= 9 Then  ' FX01-10
-            v = (Actual(b) And &HC0) >> 6
+            v = (Actual(n + 6) And &HC0) >> 6
             ' Zero means the effect is not tied to a pedal; 1 to 3 pick pedal 0 to 2 once reduced
             ' by one.
             If v > 0 Then

@@ -502,8 +502,8 @@ Partial Public Class frmEmulator
                 ShowBank()
                 AddTextRTF("", "(Set Bank " & BankLetter(BankNow).ToString & ")")
               ElseIf lpInd >= 48 And lpInd <= 51 Then      'set page number
-                ' With four pages, type 51 is ignored.
-                If PAGE_COUNT = 4 And (lpInd And 3) = 3 Then
+                ' Without a fourth page, type 51 is ignored.
+                If PAGE_COUNT < 4 And (lpInd And 3) = 3 Then
                 Else
                   ShowPage(lpInd And 3)
                   AddTextRTF("", "(Set Page " & (PageNow + 1).ToString & ")")
@@ -536,7 +536,7 @@ Partial Public Class frmEmulator
             ElseIf lpInd = 0 Then       'change all relays to values given by value 1
               ShowRelays(bInd)
             ElseIf lpInd <= 8 Then
-              AddTextRTF("", "(Pause " & Plural(CInt(bInd) * lpInd, "millisecond", "s"))
+              AddTextRTF("", "(Pause " & Plural(CInt(bInd) * lpInd, "millisecond", "s") & ")")
               Thread.Sleep(CInt(bInd) * lpInd)
             End If
           End If
@@ -595,7 +595,7 @@ Partial Public Class frmEmulator
         s = ""
       End If
       s &= HexPair(TmpLibData(ind - 1, j))
-      If TmpLibData(ind - 1, j) = &HF7 And j < (fin - stt) Then
+      If TmpLibData(ind - 1, j) = &HF7 And j < fin Then
         AddTextRTF(s, "")
         s = ""
       End If

@@ -183,6 +183,12 @@ Partial Public Class frmMain
                 mnuitem.Checked = False
             End If
         Next
+        For Each mnuitem In ToolStripMenuItem8.DropDownItems
+            If TypeOf mnuitem IsNot ToolStripSeparator Then
+                mnuitem.Enabled = True
+                mnuitem.Checked = False
+            End If
+        Next
         For Each mnuitem In mnuFswAndHold.DropDownItems
             If TypeOf mnuitem IsNot ToolStripSeparator Then
                 mnuitem.Enabled = True

@@ -164,7 +164,7 @@ Partial Public Class frmMain
                 SetDataBit(&H80, MidiMsgSendType > 2, 567 + EditFsw)
                 SetData(494 + EditFsw, MidiMsgLibNum)
                 'turn off page led if redefining footswitch from LED to another function
-                If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = EditFsw) And Not IsOnboardPedalFsw(EditFsw) Then
+                If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And Not IsOnboardPedalFsw(EditFsw) Then
                     mnuFswPageLed_Click(mnuFswPageLedNone, e)
                 End If
                 DisplayFsw()

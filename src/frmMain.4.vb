@@ -1042,7 +1042,7 @@ Partial Public Class frmMain
         If cmbMode.SelectedIndex = 0 Then
             Return (0) ' No PC if this is an override file
         Else
-            GetPatchOverrides(scrPatchNum.Value)
+            GetPatchOverrides(PatchIndex)
             If Actual(3) = 129 Then
                 Return (129)
             ElseIf Actual(3) = 131 Then

@@ -379,7 +379,7 @@ Partial Public Class frmMain
 
             For x = 0 To 15
                 strInputLine = ""
-                For i = 0 To 9
+                For i = 0 To 8
                     strInputLine &= Chr(Data(567 + x * 9 + i) And 127)
                 Next i
                 If Trim(strInputLine) = "" Then
@@ -396,7 +396,7 @@ Partial Public Class frmMain
             'Make sure that all FSW patch names are set if they are not being used
             For x = 0 To 9
                 strInputLine = ""
-                For i = 0 To 5
+                For i = 0 To 4
                     strInputLine &= Chr(Data(711 + x * 5 + i))
                 Next i
                 ' Blank footswitch names get a default; the last one differs from the first nine,

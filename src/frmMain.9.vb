@@ -14,7 +14,7 @@ Partial Public Class frmMain
         Next i
 
         bLibSaved = False
-        n = GetFreeBytes(False) - EditLibMsgSize
+        n = GetFreeBytes(False) + EditLibMsgSize
         ' The edit budget is n - 1, capped at 255, the row width swapped by the move handlers.
         ' With n = 300 the budget is 255; with n = 100 it is 99.
         EditLibFreeBytes = IIf(n - 1 > 255, 255, n - 1)

@@ -496,6 +496,7 @@ Public Class frmOverrides
                 MessageBox.Show("Sorry, not enough space for these overrides.  You have exceeded by " & Plural(i1 - iBytesFree, "byte", "s"),
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 bIsOkay = False
+                bOvrSaved = False
             End If
 
         End If
