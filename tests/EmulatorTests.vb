@@ -35,7 +35,7 @@ Public Class EmulatorTests
     <Fact>
     Public Sub PatchSwitchSendsItsProgramToTheDevice()
         Dim frm As frmMain = StartEditor("TB-8")
-        Assign(frm, frm.butFsw01, frm.mnuFswPatch3)
+        Assign(frm, frm.butFsw02, frm.mnuFswPatch3)
         Data(130 + 3) = 42 Or &H80 ' program 42, FX9 on by default
         Dim logged As String = ""
         Dim sent() As String = RunEmulator(frm, Sub(emu)

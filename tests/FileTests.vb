@@ -22,6 +22,13 @@ Public Class FileTests
         End Using
     End Sub
 
+    ''' <summary>Saves and opens the settings again, so the editor shows what was put in Data.</summary>
+    Friend Shared Sub Reload(frm As frmMain)
+        Dim file As String = Path.Combine(NewFolder("reload"), "reload.eep")
+        SaveAs(frm, file)
+        Open(frm, file)
+    End Sub
+
     Friend Shared Sub Open(frm As frmMain, path As String, ParamArray replies() As Func(Of Form, Boolean))
         Using New Answers({ChooseFile(frm.OpenFileDialog1, path)}.Concat(replies).ToArray())
             frm.OpenToolStripMenuItem.PerformClick()

@@ -38,7 +38,9 @@ Friend Module Ui
     Public Function Click(f As Control, text As String) As Boolean
         For Each c As Control In f.Controls
             If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text AndAlso c.Visible Then
-                CType(c, Button).PerformClick()
+                ' clicked from the form's own message loop, so a dialog that the click opens is
+                ' answered too
+                c.BeginInvoke(New Action(AddressOf CType(c, Button).PerformClick))
                 Return True
             End If
             If Click(c, text) Then Return True
@@ -105,7 +107,7 @@ Friend Module Ui
         End Property
 
         Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles Tmr.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                 If f.Visible AndAlso f.Modal Then
                     If Pending.Count > 0 AndAlso Pending.Peek()(f) Then
                         Pending.Dequeue()
@@ -117,7 +119,7 @@ Friend Module Ui
                     Waited += 1
                     If Waited > 100 Then
                         Messages.Add("unanswered: " & f.Text)
-                        f.Close()
+                        If Not (Click(f, "Cancel") OrElse Click(f, "No") OrElse Click(f, "OK")) Then f.DialogResult = DialogResult.Cancel
                         Waited = 0
                     End If
                     Return
