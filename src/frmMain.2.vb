@@ -70,14 +70,13 @@ Partial Public Class frmMain
         SetDirtyState(False)
         bLoadFinished = True
         ' Command() is the whole command line, so only a single path ending in .eep, in any case,
-        ' is tried. A file that fails to open (OpenFileNow then drops its name) falls through to a
-        ' new file.
+        ' is tried. Any failure while opening falls through to a new file.
         If Strings.Right(Command(), 4).ToLower = ".eep" Then 'Try to open file named in the command line
             If File.Exists(Command()) Then 'Try to open file named in the command line
                 Try
                     strFileNow = System.IO.Path.GetFullPath(Command())
                     OpenFileNow()
-                    bFileName = strFileNow <> ""
+                    bFileName = True
                 Catch ex As Exception
                     'do nothing
                 End Try

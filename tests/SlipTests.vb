@@ -202,4 +202,18 @@ Public Class SlipTests
         CloseAll()
     End Sub
 
+    <Fact>
+    Public Sub PageLedLeavesASwitchMadeSendMidi()
+        Dim frm As frmMain = Advanced()
+        frm.tabFswPage.SelectedIndex = 1
+        EmulatorTests.Assign(frm, frm.butFsw03, frm.mnuFswPageLedRed)
+        Assert.Equal(&H11, CInt(Data(530 + 1)))
+        Using New Answers(Function(f) TypeOf f Is frmSendMidi AndAlso Click(f, "OK"))
+            EmulatorTests.Assign(frm, frm.butFsw03, frm.mnuFswSendMIDI)
+        End Using
+        Assert.Equal(&H3F, Data(458 + 9) And &H3F)
+        Assert.Equal(0, CInt(Data(530 + 1)))
+        CloseAll()
+    End Sub
+
 End Class

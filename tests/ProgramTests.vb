@@ -1,0 +1,60 @@
+''' <summary>
+''' The program started as a user starts it, with a settings file on its command line; its windows
+''' are found and answered with xdotool.
+''' </summary>
+Public Class ProgramTests
+
+    Private Shared Function Xdo(args As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>The first window whose title matches, waiting up to 30 seconds; "" if none.</summary>
+    Private Shared Function WaitForWindow(title As String) As String
+        For i As Integer = 1 To 60
+            Dim found As String = Xdo("search --name """ & title & """").Trim()
+            If found <> "" Then Return found.Split(ControlChars.Lf)(0)
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
+    Private Shared Function Start(file As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", """" & GetType(frmMain).Assembly.Location & """ " & file) With {.UseShellExecute = False})
+    End Function
+
+    <Fact>
+    Public Sub FileOnTheCommandLineIsOpened()
+        Dim frm As frmMain = StartEditor("TB-5")
+        Dim file As String = Path.Combine(FileTests.NewFolder("command"), "given.eep")
+        FileTests.SaveAs(frm, file)
+        CloseAll()
+        Using p As Process = Start(file)
+            Try
+                Assert.NotEqual("", WaitForWindow("given\.eep - "))
+            Finally
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BadFileOnTheCommandLineFallsThroughToANewFile()
+        Dim file As String = Path.Combine(FileTests.NewFolder("command"), "bad.eep")
+        IO.File.WriteAllLines(file, {FileTests.Record(0, 99), ":00000001FF"})
+        Using p As Process = Start(file)
+            Try
+                Dim box As String = WaitForWindow("^FennoRel$")
+                Assert.NotEqual("", box)
+                Xdo("key --window " & box & " Return")
+                Assert.NotEqual("", WaitForWindow("Select Your TB Model"))
+            Finally
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+End Class
