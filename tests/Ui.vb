@@ -20,6 +20,7 @@ Friend Module Ui
     ''' </summary>
     Public Function StartEditor(Optional model As String = "TB-8") As frmMain
         CloseAll()
+        Guard = New Answers()
         Dim frm As frmMain = MyProject.Forms.frmMain
         Using New Answers(Function(f) TypeOf f Is frmModelSelect AndAlso Click(f, model))
             frm.Show()
@@ -28,7 +29,12 @@ Friend Module Ui
         Return frm
     End Function
 
+    ''' <summary>While a test runs, a dialog that nothing answers is noted and closed.</summary>
+    Private Guard As Answers
+
     Public Sub CloseAll()
+        If Guard IsNot Nothing Then Guard.Dispose()
+        Guard = Nothing
         Messages.Clear()
         MyProject.Forms.frmMain = Nothing
         bSettingsDirty = False
