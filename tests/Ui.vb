@@ -124,7 +124,8 @@ Friend Module Ui
                     ' instead of waiting for ever
                     Waited += 1
                     If Waited > 100 Then
-                        Messages.Add("unanswered: " & f.Text)
+                        Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", AnyMember)
+                        Messages.Add("unanswered: " & f.Text & If(msg Is Nothing, "", ": " & CStr(msg.GetValue(f))))
                         If Not (Click(f, "Cancel") OrElse Click(f, "No") OrElse Click(f, "OK")) Then f.DialogResult = DialogResult.Cancel
                         Waited = 0
                     End If
