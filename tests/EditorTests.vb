@@ -5,12 +5,6 @@ Imports FennoRel.My
 ''' </summary>
 Public Class EditorTests
 
-    Private Shared Function Advanced() As frmMain
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
-        Return frm
-    End Function
-
     <Fact>
     Public Sub NewAndExitAskToSaveAChangedFile()
         Dim frm As frmMain = StartEditor("TB-8")
@@ -67,7 +61,7 @@ Public Class EditorTests
 
     <Fact>
     Public Sub AdvancedTabsComeAndGoAndKeepWhatBasicCannotShow()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Assert.Equal(9, frm.tabMain.TabCount)
         Using New Answers(Function(f) TypeOf f Is frmSendMidi AndAlso Click(f, "OK"))
             EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswSendMIDI)
@@ -84,7 +78,7 @@ Public Class EditorTests
 
     <Fact>
     Public Sub FootswitchMenuAssignsEachKindOfAction()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Dim fsw As Button = frm.butFsw02
         Dim assigned = Function(item As ToolStripMenuItem) As Integer
                            EmulatorTests.Assign(frm, fsw, item)

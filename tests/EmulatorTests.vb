@@ -54,8 +54,7 @@ Public Class EmulatorTests
 
     <Fact>
     Public Sub EachKindOfSwitchPedalAndLog()
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrEffect.Value = 0
         frm.chkEffectCCaNum.Checked = True
         frm.spnEffectCCaNum.Value = 40

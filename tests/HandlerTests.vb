@@ -4,12 +4,6 @@
 ''' </summary>
 Public Class HandlerTests
 
-    Private Shared Function Advanced() As frmMain
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
-        Return frm
-    End Function
-
     ''' <summary>Saves through File > Save As and reads the file's bytes back.</summary>
     Friend Shared Function Saved(frm As frmMain) As Byte()
         Dim file As String = Path.Combine(FileTests.NewFolder("saved"), "saved.eep")
@@ -27,7 +21,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub MidiTab()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.spnMidiChan.Value = 5
         frm.optMidiCC.PerformClick()
         frm.spnMidiLSB.Value = 20
@@ -48,7 +42,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub PatchesTab()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrPatchNum.Value = 12
         Assert.Equal("Bank B Name:", frm.labBankName.Text)
         frm.txtBankName.Text = "Rock"
@@ -70,7 +64,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub EffectsTab()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrEffect.Value = 2
         frm.chkEffectCCaNum.Checked = True
         frm.spnEffectCCaNum.Value = 40
@@ -100,7 +94,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub AxeFxOptions()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Assert.False(frm.chkAxeFxSceneName.Enabled)
         frm.lstAxeFxModel.SelectedIndex = 3
         frm.chkAxeFxTuner.Checked = True
@@ -121,7 +115,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub ChannelKeepsTheOtherBitsOfItsByte()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.cmbPatchDisplay.SelectedIndex = 3
         frm.chkPatchBase1.Checked = True
         frm.spnMidiChan.Value = 9
@@ -131,7 +125,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub ProgramNumberKeepsFx9()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.chkPatchF9.Checked = True
         frm.spnMidiPC.Value = 100
         Assert.Equal(&H80 Or 99, CInt(Data(130)))
@@ -140,7 +134,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub RadioButtonBeingUncheckedWritesNothing()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.optMidiLib.PerformClick()
         frm.optMidiPC.PerformClick()
         Assert.Equal(255, CInt(Data(3)))
@@ -154,7 +148,7 @@ Public Class HandlerTests
 
     <Fact>
     Public Sub BankNameKeepsBit7()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Data(eBankNames + 3) = Data(eBankNames + 3) Or &H80
         frm.txtBankName.Text = "Clean"
         Assert.Equal(&H80 Or Asc("a"), CInt(Data(eBankNames + 3)))

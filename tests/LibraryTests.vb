@@ -4,8 +4,7 @@
 Public Class LibraryTests
 
     Private Shared Function Advanced() As frmMain
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
+        Dim frm As frmMain = StartAdvanced()
         OnceWarning.bLibMax = True
         OnceWarning.bOvrSpace = True
         Return frm

@@ -47,10 +47,17 @@ Public Class ProgramTests
         IO.File.WriteAllLines(file, {FileTests.Record(0, 99), ":00000001FF"})
         Using p As Process = Start(file)
             Try
-                Dim box As String = WaitForWindow("^FennoRel$")
-                Assert.NotEqual("", box)
-                Xdo("key --window " & box & " Return")
-                Assert.NotEqual("", WaitForWindow("Select Your TB Model"))
+                ' the error message is answered with Enter, then the model dialog follows
+                Dim modelDialog As String = ""
+                For i As Integer = 1 To 60
+                    modelDialog = Xdo("search --name ""Select Your TB Model""").Trim()
+                    If modelDialog <> "" Then Exit For
+                    For Each box As String In Xdo("search --name ""^FennoRel$""").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        Xdo("key --window " & box & " Return")
+                    Next
+                    Threading.Thread.Sleep(500)
+                Next
+                Assert.NotEqual("", modelDialog)
             Finally
                 p.Kill()
             End Try

@@ -3,12 +3,6 @@
 ''' </summary>
 Public Class SlipTests
 
-    Private Shared Function Advanced() As frmMain
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
-        Return frm
-    End Function
-
     ''' <summary>Puts library books in place as opening a file does.</summary>
     Friend Shared Sub Books(ParamArray books()() As Byte)
         Data(dLibCount) = CByte(books.Length)
@@ -48,7 +42,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub AxeFxNumberLeavesOutFx9()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.cmbPatchDisplay.SelectedIndex = 2
         frm.chkMidiMSB.Checked = True
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswPatch3)
@@ -64,7 +58,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub LibraryBookCommandsAndLog()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.optMidiLib.PerformClick()
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswPatch3)
         ' Set Page 4, pause 5 ms, then a SysEx message and a program change
@@ -87,7 +81,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub OrHoldPageShowsInPageColour()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswPatch1)
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswOrHoldPageUp)
         Dim colour As Color
@@ -98,7 +92,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub EditingABookCountsItsOwnBytesAsFree()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         ' little space left: the first book, of 10 bytes, is edited unchanged
         Books(New Byte(9) {}, New Byte(247) {}, New Byte(247) {}, New Byte(247) {}, New Byte(199) {})
         FileTests.Reload(frm)
@@ -118,7 +112,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub DeletingABookRenumbersEachPatchByItsOwnType()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Books({1}, {2})
         ' patch 5 sends library books through MIDI override 1; the patch on show sends programs
         Data(eOvrMIDI + 1) = 129
@@ -135,7 +129,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub OverrideTooLargeForTheSpaceIsNotStored()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         Books(New Byte(247) {}, New Byte(247) {}, New Byte(247) {}, New Byte(247) {})
         FileTests.Reload(frm)
         Assert.Equal(4, GetFreeBytes(False))
@@ -159,7 +153,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub OrHoldBankTickStaysWithItsSwitch()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswPatch1)
         EmulatorTests.Assign(frm, frm.butFsw02, frm.mnuFswOrHoldBankA)
         frm.butFsw02.PerformClick()
@@ -173,7 +167,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub BlankNameBesideANamedOneIsDefaulted()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrPatchNum.Value = 10
         frm.txtBankName.Text = "Rock"
         frm.scrPatchNum.Value = 0
@@ -204,7 +198,7 @@ Public Class SlipTests
 
     <Fact>
     Public Sub PageLedLeavesASwitchMadeSendMidi()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.tabFswPage.SelectedIndex = 1
         EmulatorTests.Assign(frm, frm.butFsw03, frm.mnuFswPageLedRed)
         Assert.Equal(&H11, CInt(Data(530 + 1)))

@@ -3,15 +3,9 @@
 ''' </summary>
 Public Class TabTests
 
-    Private Shared Function Advanced() As frmMain
-        Dim frm As frmMain = StartEditor("TB-8")
-        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
-        Return frm
-    End Function
-
     <Fact>
     Public Sub PageNameBankAndLed()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.tabFswPage.SelectedIndex = 2
         frm.txtPageName.Text = "Solo"
         frm.lstPageBank.SelectedIndex = 4
@@ -29,7 +23,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub StepperAndBs2Pedal()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrUpDown.Value = 1
         frm.chkCcUpDown.Checked = True
         frm.spnUpDownCcNum.Value = 20
@@ -53,7 +47,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub PatchChangeCommandsAndEventOrder()
-        Dim frm As frmMain = Advanced()
+        Dim frm As frmMain = StartAdvanced()
         frm.scrPatchChange.Value = 2
         frm.chkPcCcNum.Checked = True
         frm.spnPcCcNum.Value = 40

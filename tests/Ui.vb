@@ -29,6 +29,13 @@ Friend Module Ui
         Return frm
     End Function
 
+    ''' <summary>Starts the editor for a TB-8 and switches it to Advanced Options.</summary>
+    Public Function StartAdvanced() As frmMain
+        Dim frm As frmMain = StartEditor("TB-8")
+        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
+        Return frm
+    End Function
+
     ''' <summary>While a test runs, a dialog that nothing answers is noted and closed.</summary>
     Private Guard As Answers
 
