@@ -68,7 +68,6 @@ Module MidiModule
     End Sub
 
     Public Sub MidiOpen(id As Integer)
-        MidiClose()
         If midiOutOpen(hMidiOut, id, IntPtr.Zero, IntPtr.Zero, CALLBACK_NULL) <> 0 Then hMidiOut = IntPtr.Zero
     End Sub
 

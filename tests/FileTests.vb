@@ -4,9 +4,17 @@ Public Class FileTests
     Friend Shared Function Record(addr As Integer, ParamArray bytes() As Byte) As String
         Dim all As New List(Of Byte) From {CByte(bytes.Length), CByte(addr \ 256), CByte(addr And 255), 0}
         all.AddRange(bytes)
-        Dim sum As Integer = all.Sum(Function(b) CInt(b))
-        all.Add(CByte((256 - (sum And 255)) And 255))
-        Return ":" & String.Concat(all.Select(Function(b) b.ToString("X2")))
+        Return WithChecksum(":" & String.Concat(all.Select(Function(b) b.ToString("X2"))))
+    End Function
+
+    ''' <summary>The sum, mod 256, of a record's hex bytes; 0 for a record with a right checksum.</summary>
+    Friend Shared Function ByteSum(line As String) As Integer
+        Return Enumerable.Range(0, (line.Length - 1) \ 2).Sum(Function(i) Convert.ToInt32(line.Substring(1 + 2 * i, 2), 16)) Mod 256
+    End Function
+
+    ''' <summary>The record with its checksum appended.</summary>
+    Friend Shared Function WithChecksum(line As String) As String
+        Return line & ((256 - ByteSum(line)) Mod 256).ToString("X2")
     End Function
 
     ''' <summary>An empty folder for a test's files.</summary>

@@ -8,9 +8,8 @@ Public Class RuleTests
         Dim frm As frmMain = StartEditor("TB-8")
         Dim dir As String = FileTests.NewFolder("bad")
         Dim good As String = FileTests.Record(470, 9)
-        Dim count As String = FileTests.Record(470, 1, 2)
-        count = ":01" & count.Substring(3, count.Length - 5)
-        count &= CByte((256 - Enumerable.Range(0, (count.Length - 1) \ 2).Sum(Function(i) Convert.ToInt32(count.Substring(1 + 2 * i, 2), 16)) Mod 256) Mod 256).ToString("X2")
+        ' two data bytes under a count of one, with a right checksum
+        Dim count As String = FileTests.WithChecksum(":0101D6000102")
         Dim cases = {({":0100", "Data line too short:"}), ({":020000020000FC", "Not a data line:"}),
                      ({good.Substring(0, good.Length - 2) & "00", "Incorrect checksum:"}), ({count, "Incorrect data bytes:"}),
                      ({FileTests.Record(2047, 1, 2), "Data address past end of EEPROM:"}), ({FileTests.Record(0, 99), "Incorrect settings file version"})}
@@ -36,7 +35,7 @@ Public Class RuleTests
         Assert.Equal(Enumerable.Range(0, 48).Select(Function(i) i * 16), addresses)
         Assert.Equal(":09" & "02F0" & "00", lines(47).Substring(0, 9))
         For Each line As String In lines
-            Assert.Equal(0, Enumerable.Range(0, (line.Length - 1) \ 2).Sum(Function(i) Convert.ToInt32(line.Substring(1 + 2 * i, 2), 16)) Mod 256)
+            Assert.Equal(0, FileTests.ByteSum(line))
         Next
         ' without the programs and effects, 130 to 449 are left out
         frm.chkSavePatchFx.Checked = False
