@@ -157,7 +157,7 @@ Partial Public Class frmMain
 
                 'Process Bank/Patch assignments
                 iBankPatch = Data(494 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE))
-                If (iBankPatch And 64) <> 0 Then
+                If GetFswActionType(Data(458 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) = FswActionType.Patch And (iBankPatch And 64) <> 0 Then
                     ' Example: secondary &H63 gives bank 3, and primary 5 gives patch index 4, so
                     ' slot 34 is marked.
                     iBankPatch = CByte(iBankPatch And 15)
@@ -169,7 +169,7 @@ Partial Public Class frmMain
 
         Next j
 
-        If (Data(494 + EditFsw) And 64) <> 0 Then
+        If GetFswActionType(Data(458 + EditFsw) And 63) = FswActionType.Patch And (Data(494 + EditFsw) And 64) <> 0 Then
             ' Same mapping for the current switch: primary 5 with secondary &H63 preselects 4 + 3
             ' * 10 = 34.
             BankPatchSelection = CByte(((Data(458 + EditFsw) And 63) - 1) + ((Data(494 + EditFsw) And 63 And 15) * 10))

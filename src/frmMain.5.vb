@@ -441,6 +441,8 @@ Partial Public Class frmMain
             sender.Value = NoCC32(sender.Value, l)
             l = sender.Value
             SetData(GetMidiBaseAddress() + 2, CByte(sender.Value))
+            ' The MFC Patches tab shows this number in its CC label.
+            If bSetData Then DisplayPatchBank()
         ElseIf optMidiPC.Checked And chkMidiLSB.Checked Then
             SetData(GetMidiBaseAddress() + 2, CByte(sender.Value))
         End If

@@ -311,7 +311,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function SaveFile(ByVal strFileName As String) As Boolean
-        Dim objFileOut As New StreamWriter(strFileName)
+        Dim objFileOut As StreamWriter
         Dim strInputLine As String
         Dim ArrInd As Integer
         Dim i As Integer
@@ -323,6 +323,7 @@ Partial Public Class frmMain
         Dim bSavePatchFx As Boolean = (Data(90) And 1) <> 0
         Dim x As Integer
         Try
+            objFileOut = New StreamWriter(strFileName)
             ' Version and footswitch count are put into Data first, so every saved file carries
             ' them at addresses 0 and 1.
             Data(0) = SETTINGS_VERSION     'Set version of settings file

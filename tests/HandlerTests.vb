@@ -25,6 +25,7 @@ Public Class HandlerTests
         frm.spnMidiChan.Value = 5
         frm.optMidiCC.PerformClick()
         frm.spnMidiLSB.Value = 20
+        Assert.Equal("CC:20 Value:", frm.labPatchPC.Text)
         frm.scrMIDI.Value = 2
         Assert.Equal("MIDI Override 2", frm.labMIDI.Text)
         frm.optMidiPC.PerformClick()

@@ -210,4 +210,44 @@ Public Class SlipTests
         CloseAll()
     End Sub
 
+    <Fact>
+    Public Sub BankPatchDialogGreysOnlyRealPairs()
+        Dim frm As frmMain = StartAdvanced()
+        ' switch 1 sends book 74, switch 3 is Patch 3 of bank B, switch 5 sets relays (1 on, 3 off)
+        Data(458) = FSW_LIB_MIDI : Data(494) = 74
+        Data(458 + 2) = 4 : Data(494 + 2) = 1 Or 32 Or 64
+        Data(458 + 4) = FSW_FX_RELAYS : Data(494 + 4) = 81
+        Dim taken As New List(Of String)
+        Dim look As Func(Of Form, Boolean) = Function(f)
+                                                 If TypeOf f IsNot frmBankPatch Then Return False
+                                                 taken.AddRange(f.Controls.OfType(Of Label)().Where(Function(l) Not l.Enabled).Select(Function(l) l.Text))
+                                                 f.Close()
+                                                 Return True
+                                             End Function
+        Using New Answers(look)
+            EmulatorTests.Assign(frm, frm.butFsw03, frm.mnuFswPatchBank)
+        End Using
+        Assert.Equal({"B3"}, taken)
+        ' the relay switch itself has no pair to preselect
+        Using New Answers(look)
+            EmulatorTests.Assign(frm, frm.butFsw08, frm.mnuFswPatchBank)
+        End Using
+        Assert.Equal(255, CInt(BankPatchSelection))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub SaveToAMissingFolderShowsTheErrorAndKeepsTheSettings()
+        Dim frm As frmMain = StartAdvanced()
+        frm.txtBankName.Text = "Rock"
+        Using New Answers(ChooseFile(frm.SaveFileDialog1, Path.Combine(FileTests.NewFolder("missing"), "no", "x.eep")), Reply("OK"))
+            frm.SaveAsToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Contains("no", Messages.Single())
+        Assert.True(frm.Visible)
+        Assert.True(bSettingsDirty)
+        Assert.DoesNotContain("x.eep", frm.Text)
+        CloseAll()
+    End Sub
+
 End Class
