@@ -187,7 +187,7 @@ Partial Public Class frmMain
             ' Only one of the two name options is kept in basic mode, and the patch name wins.
             If (chkAxeFxPatchName.Checked) And (chkAxeFxSceneName.Checked) Then chkAxeFxSceneName.Checked = False
             For I = 0 To 35
-                If GetFswActionType((Data(I + 458) And &H3F) = 1) And ((Data(I + 494) And &H40) = &H40) Then
+                If GetFswActionType(Data(I + 458) And &H3F) = FswActionType.Patch And ((Data(I + 494) And &H40) = &H40) Then
                     BankPatchFsw(I, 0) = Data(I + 458)
                     BankPatchFsw(I, 1) = Data(I + 494)
                     Data(I + 458) = 0

@@ -250,4 +250,16 @@ Public Class SlipTests
         CloseAll()
     End Sub
 
+    <Fact>
+    Public Sub BasicModeKeepsEveryBankPairAside()
+        Dim frm As frmMain = StartAdvanced()
+        ' switch 3 is Patch 3 of bank B
+        Data(458 + 2) = 4 : Data(494 + 2) = 1 Or 32 Or 64
+        frm.BasicOperationToolStripMenuItem.PerformClick()
+        Assert.Equal({0, 0}, {CInt(Data(458 + 2)), CInt(Data(494 + 2))})
+        frm.AdvancedOptionsToolStripMenuItem.PerformClick()
+        Assert.Equal({4, &H61}, {CInt(Data(458 + 2)), CInt(Data(494 + 2))})
+        CloseAll()
+    End Sub
+
 End Class
