@@ -24,8 +24,8 @@ Public Class FileTests
         Return Directory.CreateDirectory(dir).FullName
     End Function
 
-    Friend Shared Sub SaveAs(frm As frmMain, path As String)
-        Using New Answers(ChooseFile(frm.SaveFileDialog1, path))
+    Friend Shared Sub SaveAs(frm As frmMain, path As String, ParamArray replies() As Func(Of Form, Boolean))
+        Using New Answers({ChooseFile(frm.SaveFileDialog1, path)}.Concat(replies).ToArray())
             frm.SaveAsToolStripMenuItem.PerformClick()
         End Using
     End Sub

@@ -240,9 +240,7 @@ Public Class SlipTests
     Public Sub SaveToAMissingFolderShowsTheErrorAndKeepsTheSettings()
         Dim frm As frmMain = StartAdvanced()
         frm.txtBankName.Text = "Rock"
-        Using New Answers(ChooseFile(frm.SaveFileDialog1, Path.Combine(FileTests.NewFolder("missing"), "no", "x.eep")), Reply("OK"))
-            frm.SaveAsToolStripMenuItem.PerformClick()
-        End Using
+        FileTests.SaveAs(frm, Path.Combine(FileTests.NewFolder("missing"), "no", "x.eep"), Reply("OK"))
         Assert.Contains("no", Messages.Single())
         Assert.True(frm.Visible)
         Assert.True(bSettingsDirty)
