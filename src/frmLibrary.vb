@@ -310,6 +310,7 @@ Public Class frmLibrary
                 ' stops with a message and nothing is inserted.
                 For iT = EditLibMsgSize - 1 To 0 Step -1
                     If EditLibMsgData(iT) = &HF7 Then
+                        DecodeHex(False)
                         MessageBox.Show("The checksum is calculated from the previous F0 value (start of system exclusive) to the current text position.  However, found F7 (end of system exclusive) before current text position.", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit For
                     End If

@@ -59,6 +59,15 @@ Public Class LibraryTests
             frm.butLibEdit.PerformClick()
         End Using
         Assert.Equal(9, CInt(TmpLibData(frm.scrLibrary.Value, 1)))
+        ' a checksum refused for the F7 before the caret leaves the whole message to be saved
+        Using New Answers(Book("F0 01 F7 02 03", "", Sub(dlg)
+                                                         dlg.txtMessage.SelectionStart = 11
+                                                         ClickOn(dlg.butAxeFx)
+                                                     End Sub), Reply("OK"))
+            frm.butLibEdit.PerformClick()
+        End Using
+        Assert.StartsWith("The checksum is calculated", Messages.Single())
+        Assert.Equal({&HF0, 1, &HF7, 2, 3}, Enumerable.Range(0, TmpLibHeader(frm.scrLibrary.Value)).Select(Function(i) CInt(TmpLibData(frm.scrLibrary.Value, i))))
         frm.chkStartupBook.Checked = True
         frm.spnStartupBook.Value = 2
         Assert.Equal(&H20, Data(&H353) And &HF0)
