@@ -597,11 +597,11 @@ Partial Public Class frmMain
         ' Example: third switch on the page (index 2) becomes &H20, so Red writes &H21.
         bLedFsw = CByte((EditFsw Mod FSW_PER_PAGE) << 4)
 
+        If IsOnboardPedalFsw(EditFsw) = True Then bLedFsw = &HF0
+
         ' The flash bit carries over only when this switch already owns the LED. Taking the LED
         ' from another switch starts it steady.
-        If (Data(530 + tabFswPage.SelectedIndex) >> 4) <> (EditFsw Mod FSW_PER_PAGE) Then bLedPage = 0
-
-        If IsOnboardPedalFsw(EditFsw) = True Then bLedFsw = &HF0
+        If (Data(530 + tabFswPage.SelectedIndex) >> 4) <> (bLedFsw >> 4) Then bLedPage = 0
 
         ' Matched on the menu caption, not the Tag. Internal calls pass mnuFswPageLedNone and rely
         ' on its text being exactly "None".
