@@ -151,7 +151,7 @@ Partial Public Class frmMain
 
     Private Sub chkPedalCcNumb_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedCcNumY.CheckedChanged
         grpPedalY.Visible = sender.checked
-        spnPedResetY.Enabled = (chkPedResetAfterPcY.Checked Or chkPedCcDisableY.Checked Or chkPedResetY2X.Checked)
+        spnPedResetY.Enabled = (sender.Checked And (chkPedResetAfterPcY.Checked Or chkPedCcDisableY.Checked Or chkPedResetY2X.Checked))
         ' As for X, 255 marks the Y output as off.
         SetData(GetPedBaseAddress() + 2, IIf(sender.Checked, spnPedCcNumY.Value, 255))
     End Sub
