@@ -19,8 +19,9 @@ Partial Public Class frmMain
         Array.Clear(Data, 0, Data.Length)
         Me.Text = FilenameOnly(strFileNow) & " - " & My.Application.Info.ProductName
         LoadDefaults()
+        Dim objFileIn As StreamReader = Nothing
         Try
-            Dim objFileIn As New StreamReader(strFileNow)
+            objFileIn = New StreamReader(strFileNow)
             Do While objFileIn.Peek <> -1
                 ' Lines are upper-cased so hex digits and the end marker compare in one case.
                 strInputLine = Trim(objFileIn.ReadLine.ToUpper)
@@ -249,7 +250,11 @@ Partial Public Class frmMain
                 labFileMsg.ForeColor = Color.LightGoldenrodYellow
             End If
         Catch ex As Exception
+            If objFileIn IsNot Nothing Then objFileIn.Close()
             MessageBox.Show(ex.Message, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            LoadDefaults()
+            strFileNow = ""
+            Me.Text = My.Application.Info.ProductName
         End Try
 
         ' Runs after success, error and exception alike, so the form always shows what is in Data
@@ -311,7 +316,7 @@ Partial Public Class frmMain
     End Function
 
     Private Function SaveFile(ByVal strFileName As String) As Boolean
-        Dim objFileOut As StreamWriter
+        Dim objFileOut As StreamWriter = Nothing
         Dim strInputLine As String
         Dim ArrInd As Integer
         Dim i As Integer
@@ -472,6 +477,7 @@ Partial Public Class frmMain
             labFileMsg.ForeColor = Color.LightGoldenrodYellow
             SaveFile = True
         Catch ex As Exception
+            If objFileOut IsNot Nothing Then objFileOut.Close()
             MessageBox.Show(ex.Message, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             SaveFile = False
         End Try

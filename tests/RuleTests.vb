@@ -12,12 +12,13 @@ Public Class RuleTests
         Dim count As String = FileTests.WithChecksum(":0101D6000102")
         Dim cases = {({":0100", "Data line too short:"}), ({":020000020000FC", "Not a data line:"}),
                      ({good.Substring(0, good.Length - 2) & "00", "Incorrect checksum:"}), ({count, "Incorrect data bytes:"}),
-                     ({FileTests.Record(2047, 1, 2), "Data address past end of EEPROM:"}), ({FileTests.Record(0, 99), "Incorrect settings file version"})}
+                     ({FileTests.Record(2047, 1, 2), "Data address past end of EEPROM:"}), ({FileTests.Record(0, 99), "Incorrect settings file version"}),
+                     ({":0101D600GG00", "Could not find any recognizable digits."})}
         For Each c In cases
             Dim file As String = Path.Combine(dir, "bad.eep")
             IO.File.WriteAllLines(file, {good, c(0), ":00000001FF"})
             Messages.Clear()
-            FileTests.Open(frm, file, Reply(If(c(1).StartsWith("Incorrect settings"), "OK", "No")))
+            FileTests.Open(frm, file, Reply(If(c(1).EndsWith(":"), "No", "OK")))
             Assert.StartsWith(c(1), Messages.Single())
             Assert.NotEqual(9, CInt(Data(470)))
             Assert.DoesNotContain("bad.eep", frm.Text)
