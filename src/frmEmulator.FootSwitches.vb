@@ -578,7 +578,7 @@ Partial Public Class frmEmulator
     Dim s As String = ""
     If fin >= stt Then
 
-      Dim msg(fin - stt) As Byte, i, j As Integer
+      Dim msg(fin - stt) As Byte, j As Integer
       For j = stt To fin
         msg(j - stt) = TmpLibData(ind - 1, j)
       Next j

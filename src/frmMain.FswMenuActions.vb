@@ -19,9 +19,6 @@ Partial Public Class frmMain
         Dim iFswAction As Integer
         Dim iFswControlType As Integer
         Dim iFswControlLowValue As Integer
-        Dim iFswPrimaryAction As Integer
-        Dim iFswPrimaryControlType As Integer
-        Dim iFswPrimaryControlLowValue As Integer
         Dim iFswPrimaryLogic As Integer
         Dim iFswSecondaryAction As Integer
 
@@ -336,19 +333,13 @@ Partial Public Class frmMain
 
     Private Sub mnuFswBankPage_Click(sender As System.Object, e As System.EventArgs) Handles mnuFswBankUp.Click, mnuFswBankDown.Click, mnuFswBankToggle.Click, mnuFswBankNow.Click, mnuFswPage1.Click, mnuFswPage2.Click, mnuFswPage3.Click, mnuFswPage4.Click, mnuFswPagePrev.Click, mnuFswBankA.Click, mnuFswBankB.Click, mnuFswBankC.Click, mnuFswBankD.Click, mnuFswBankE.Click, mnuFswBankF.Click, mnuFswBankG.Click, mnuFswBankH.Click, mnuFswBankI.Click, mnuFswBankJ.Click, mnuFswBankK.Click, mnuFswBankL.Click, mnuFswBankM.Click, mnuFswBankN.Click, mnuFswBankO.Click, mnuFswBankP.Click, mnuFswPageUp.Click, mnuFswPageDown.Click, mnuFswPageSelect.Click
 
-        Dim iFswBankControlType As Integer
         Dim iFswBankControl As Integer
-        Dim iBankControlBits As Integer
 
         Dim i As Integer
         Dim j As Integer
 
-        Dim iFswAction As Integer
         Dim iFswControlType As Integer
         Dim iFswControlLowValue As Integer
-        Dim iFswPrimaryAction As Integer
-        Dim iFswPrimaryControlType As Integer
-        Dim iFswPrimaryControlLowValue As Integer
         Dim iFswPrimaryLogic As Integer
         Dim iFswSecondaryAction As Integer
 
