@@ -251,11 +251,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub spnUpDownCcNum_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles spnUpDownCcNum.ValueChanged
-        Static l As Integer
-        ' l holds the last accepted value and is handed to NoCC32 with the new one. The result is
+        Static LastCcNum As Integer
+        ' LastCcNum holds the last accepted value and is handed to NoCC32 with the new one. The result is
         ' written back to the spinner and stored as the type byte.
-        sender.Value = NoCC32(sender.value, l)
-        l = sender.Value
+        sender.Value = NoCC32(sender.value, LastCcNum)
+        LastCcNum = sender.Value
         SetData(GetUpDownBaseAddress(), sender.Value)
     End Sub
 

@@ -167,13 +167,13 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private f As Integer
+    Private LastPcCcNum As Integer
     Private Sub spnPcCcNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnPcCcNum.ValueChanged
         ' Assigning Value inside its own ValueChanged handler raises the event again whenever
-        ' NoCC32 changes the number. f is updated only after that correction, so it holds the last
+        ' NoCC32 changes the number. LastPcCcNum is updated only after that correction, so it holds the last
         ' accepted value.
-        sender.Value = NoCC32(CInt(sender.Value), f)
-        f = CInt(sender.Value)
+        sender.Value = NoCC32(CInt(sender.Value), LastPcCcNum)
+        LastPcCcNum = CInt(sender.Value)
         SetData(GetPcBaseAddress() + 0, CByte(sender.Value))
     End Sub
 
@@ -435,11 +435,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub spnMidiLSB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnMidiLSB.ValueChanged
-        Static l As Integer
+        Static LastCcNum As Integer
         If optMidiCC.Checked Then
             ' Here it is the patches' CC number, which skips CC 32 as the other CC spinners do.
-            sender.Value = NoCC32(sender.Value, l)
-            l = sender.Value
+            sender.Value = NoCC32(sender.Value, LastCcNum)
+            LastCcNum = sender.Value
             SetData(GetMidiBaseAddress() + 2, CByte(sender.Value))
             ' The MFC Patches tab shows this number in its CC label.
             If bSetData Then DisplayPatchBank()
@@ -613,16 +613,16 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub spnEffectCCaNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCaNum.ValueChanged
-        Static l As Integer
-        sender.Value = NoCC32(sender.Value, l)
-        l = sender.Value
+        Static LastCcNum As Integer
+        sender.Value = NoCC32(sender.Value, LastCcNum)
+        LastCcNum = sender.Value
         If chkEffectCCaNum.Checked Then SetData(GetFxBaseAddress() + 0, CByte(sender.Value))
     End Sub
 
     Private Sub spnEffectCCbNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spnEffectCCbNum.ValueChanged
-        Static l As Integer
-        sender.Value = NoCC32(sender.Value, l)
-        l = sender.Value
+        Static LastCcNum As Integer
+        sender.Value = NoCC32(sender.Value, LastCcNum)
+        LastCcNum = sender.Value
         If chkEffectCCbNum.Checked Then SetData(GetFxBaseAddress() + 3, CByte(sender.Value))
     End Sub
 

@@ -100,27 +100,27 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub chkPedalCcNumA_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedCcNumX.CheckedChanged
+    Private Sub chkPedalCcNumX_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedCcNumX.CheckedChanged
         grpPedalX.Visible = sender.checked
         ' Unchecking stores 255 instead of a CC number to mark that output as off.
         SetData(GetPedBaseAddress(), IIf(sender.Checked, spnPedCcNumX.Value, 255))
     End Sub
 
-    Private j As Integer
-    Private Sub spnPedalCcNumA_ValueChanged(sender As Object, e As EventArgs) Handles spnPedCcNumX.ValueChanged
+    Private LastPedCcNumX As Integer
+    Private Sub spnPedalCcNumX_ValueChanged(sender As Object, e As EventArgs) Handles spnPedCcNumX.ValueChanged
         ' The previous accepted value is passed so NoCC32 can adjust the new one. Assigning Value
         ' here raises ValueChanged again whenever the value changes.
-        sender.Value = NoCC32(sender.Value, j)
+        sender.Value = NoCC32(sender.Value, LastPedCcNumX)
         ' Remember the value actually kept for the next call.
-        j = sender.Value
+        LastPedCcNumX = sender.Value
         SetData(GetPedBaseAddress(), sender.Value)
     End Sub
 
-    Private Sub spnPedalResetA_ValueChanged(sender As Object, e As EventArgs) Handles spnPedResetX.ValueChanged
+    Private Sub spnPedalResetX_ValueChanged(sender As Object, e As EventArgs) Handles spnPedResetX.ValueChanged
         SetData(GetPedBaseAddress() + 1, sender.Value)
     End Sub
 
-    Private Sub chkPedalOptionsA_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedResetAfterPcX.CheckedChanged, chkPedLastCcAfterPcX.CheckedChanged, chkPedCcDisableX.CheckedChanged, chkPedResetX2Y.CheckedChanged
+    Private Sub chkPedalOptionsX_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedResetAfterPcX.CheckedChanged, chkPedLastCcAfterPcX.CheckedChanged, chkPedCcDisableX.CheckedChanged, chkPedResetX2Y.CheckedChanged
     End Sub
 
     Private Sub chkPedalResetAfterPcX_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedResetAfterPcX.CheckedChanged
@@ -149,18 +149,18 @@ Partial Public Class frmMain
         SetDataBit(8, sender.Checked, GetPedBaseAddress() + 4)
     End Sub
 
-    Private Sub chkPedalCcNumb_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedCcNumY.CheckedChanged
+    Private Sub chkPedalCcNumY_CheckedChanged(sender As Object, e As EventArgs) Handles chkPedCcNumY.CheckedChanged
         grpPedalY.Visible = sender.checked
         spnPedResetY.Enabled = (sender.Checked And (chkPedResetAfterPcY.Checked Or chkPedCcDisableY.Checked Or chkPedResetY2X.Checked))
         ' As for X, 255 marks the Y output as off.
         SetData(GetPedBaseAddress() + 2, IIf(sender.Checked, spnPedCcNumY.Value, 255))
     End Sub
 
-    Private k As Integer
+    Private LastPedCcNumY As Integer
     Private Sub spnPedalCcNumY_ValueChanged(sender As Object, e As EventArgs) Handles spnPedCcNumY.ValueChanged
-        ' k keeps the last accepted Y value, in the same way j does for X.
-        sender.Value = NoCC32(sender.Value, k)
-        k = sender.Value
+        ' LastPedCcNumY keeps the last accepted Y value, in the same way LastPedCcNumX does for X.
+        sender.Value = NoCC32(sender.Value, LastPedCcNumY)
+        LastPedCcNumY = sender.Value
         SetData(GetPedBaseAddress() + 2, sender.Value)
     End Sub
 
