@@ -120,7 +120,7 @@ Partial Public Class frmEmulator
     Private Sub ShowPatch()
         ' When bit 4 of Data(2) is set, program numbers display from 1 instead of 0.
         Dim sbc As Integer = IIf(Data(2) And &H10, 1, 0)
-        Dim pnum As Integer = Data(130 + PatchNow) And &H7F
+        Dim pnum As Integer = Data(dProgram + PatchNow) And &H7F
         If bPatchSelected Then
             If (Actual(2) And &HC0) = &H40 Then
                 If Actual(3) = &H81 Then
@@ -137,7 +137,7 @@ Partial Public Class frmEmulator
                 Else
                     ' The number counts across banks of 128. Data 5, bank 2 and sbc 1 give 5 + 256
                     ' + 1 = 262.
-                    labLcd2.Text = "Axe-FX " & Strings.Right("00" & ((Data(130 + PatchNow) And &H7F) + (Actual(3) * &H80) + sbc).ToString, 3) & " " & Strings.Right(labLcd2.Text, 5)
+                    labLcd2.Text = "Axe-FX " & Strings.Right("00" & ((Data(dProgram + PatchNow) And &H7F) + (Actual(3) * &H80) + sbc).ToString, 3) & " " & Strings.Right(labLcd2.Text, 5)
                 End If
             Else
                 labLcd2.Text = "Patch " & MfcPatch(PatchNow) & "   " & Strings.Right(labLcd2.Text, 5)
@@ -240,7 +240,7 @@ Partial Public Class frmEmulator
     Private Sub ShowAll()
         labPage.Text = "Page " & (PageNow + 1).ToString
         ' The low three bits choose one of 8 LED images for the page.
-        labPage.Image = imgLED.Images(Data(530 + PageNow) And 7)
+        labPage.Image = imgLED.Images(Data(dPageLeds + PageNow) And 7)
         EnablePedals()
         If labFsw01a.Visible Then ShowFsw(labFsw01a)
         If labFsw01b.Visible Then ShowFsw(labFsw01b)
@@ -282,7 +282,7 @@ Partial Public Class frmEmulator
         If HasPageName(PageNow) Then
             lcd = ""
             For n = 0 To 4
-                lcd &= Chr(Data(547 + n + PageNow * 5))
+                lcd &= Chr(Data(ePageNames + n + PageNow * 5))
             Next
             labLcd1.Text = Strings.Left(labLcd1.Text, 11) & lcd
 
@@ -431,7 +431,7 @@ Partial Public Class frmEmulator
 
     Private Sub ShowFsw(ByVal lab As Label)
         Dim nFsw As Integer = GetFswIndex(lab.Tag)
-        Dim ll As Integer = Data(458 + nFsw) And &H3F
+        Dim ll As Integer = Data(dFswIndex1 + nFsw) And &H3F
         Dim lls1, lls2 As Byte
 
         ' Labels whose text contains "group" keep their current look.
@@ -440,11 +440,11 @@ Partial Public Class frmEmulator
         ' partner from the second table. A secondary switch reads the first table 36 bytes back
         ' and its own byte as lls2.
         If 458 + nFsw < 494 Then
-            lls1 = Data(458 + nFsw)
-            lls2 = Data(494 + nFsw)            ' Patch only
+            lls1 = Data(dFswIndex1 + nFsw)
+            lls2 = Data(dFswIndex2 + nFsw)            ' Patch only
         Else
-            lls1 = Data(458 + nFsw - 36)
-            lls2 = Data(458 + nFsw)
+            lls1 = Data(dFswIndex1 + nFsw - 36)
+            lls2 = Data(dFswIndex1 + nFsw)
         End If
 
         Select Case GetFswActionType(ll)
@@ -497,23 +497,23 @@ Partial Public Class frmEmulator
                 ' Bit 6 of lls1 picks which of the two up/down controllers this switch follows.
                 ' Each controller has 4 bytes starting at 536 and an enable byte at 543 + ind.
                 Dim ind As Integer = ((lls1 And &HC0) >> 6) And 1
-                If Data(543 + ind) = 0 Then
+                If Data(dUpDown1Step + ind) = 0 Then
                     lab.BackColor = clrEffectOff
-                ElseIf Data(536 + ind * 4) = Data(537 + ind * 4) Then
+                ElseIf Data(dUpDown1LimitDown + ind * 4) = Data(dUpDown1LimitUp + ind * 4) Then
                     lab.BackColor = clrEffectOff
-                ElseIf Data(536 + ind * 4) > Data(537 + ind * 4) Then
+                ElseIf Data(dUpDown1LimitDown + ind * 4) > Data(dUpDown1LimitUp + ind * 4) Then
                     If ll = 61 Then  ' Up/Down
-                        If UpDown(ind, 0) = Data(536 + ind * 4) Then
+                        If UpDown(ind, 0) = Data(dUpDown1LimitDown + ind * 4) Then
                             lab.BackColor = clrPatchOn
-                        ElseIf UpDown(ind, 0) > Data(538 + ind * 4) Then
+                        ElseIf UpDown(ind, 0) > Data(dUpDown1Start + ind * 4) Then
                             lab.BackColor = clrEffectOn
                         Else
                             lab.BackColor = clrEffectOff
                         End If
                     Else             ' Down/Up
-                        If UpDown(ind, 0) = Data(537 + ind * 4) Then
+                        If UpDown(ind, 0) = Data(dUpDown1LimitUp + ind * 4) Then
                             lab.BackColor = clrPatchOn
-                        ElseIf UpDown(ind, 0) < Data(538 + ind * 4) Then
+                        ElseIf UpDown(ind, 0) < Data(dUpDown1Start + ind * 4) Then
                             lab.BackColor = clrEffectOn
                         Else
                             lab.BackColor = clrEffectOff
@@ -521,17 +521,17 @@ Partial Public Class frmEmulator
                     End If
                 Else
                     If ll = 61 Then  ' Up/Down
-                        If UpDown(ind, 0) = Data(536 + ind * 4) Then
+                        If UpDown(ind, 0) = Data(dUpDown1LimitDown + ind * 4) Then
                             lab.BackColor = clrPatchOn
-                        ElseIf UpDown(ind, 0) < Data(538 + ind * 4) Then
+                        ElseIf UpDown(ind, 0) < Data(dUpDown1Start + ind * 4) Then
                             lab.BackColor = clrEffectOn
                         Else
                             lab.BackColor = clrEffectOff
                         End If
                     Else             ' Down/Up
-                        If UpDown(ind, 0) = Data(537 + ind * 4) Then
+                        If UpDown(ind, 0) = Data(dUpDown1LimitUp + ind * 4) Then
                             lab.BackColor = clrPatchOn
-                        ElseIf UpDown(ind, 0) > Data(538 + ind * 4) Then
+                        ElseIf UpDown(ind, 0) > Data(dUpDown1Start + ind * 4) Then
                             lab.BackColor = clrEffectOn
                         Else
                             lab.BackColor = clrEffectOff

@@ -72,8 +72,8 @@ Partial Public Class frmEmulator
         ' The low six bits of the action byte pick the action and the top two bits (lpInd) hold a
         ' mode flag used later (192, &H80, &H40). For example, a byte of &HC3 gives fsw 3 with
         ' lpInd 192.
-        fsw = (Data(458 + Pos) And 63)
-        lpInd = Data(458 + Pos) And 192
+        fsw = (Data(dFswIndex1 + Pos) And 63)
+        lpInd = Data(dFswIndex1 + Pos) And 192
         If InStr(lab.Text.ToLower, "group") Then Exit Sub
         If Strings.Left(lab.Text, 5) = "also " Then
           MessageBox.Show("Click the first action for both the 1st and also 2nd actions.",
@@ -84,11 +84,11 @@ Partial Public Class frmEmulator
         ' on. The rest take their first value from 36 bytes back and use their own byte as the
         ' second. For Pos 40, Val1 = Data(462) and Val2 = Data(498).
         If (458 + Pos) < 494 Then      '494 is the end of the 2nd byte map
-          Val1 = Data(458 + Pos)
-          Val2 = Data(494 + Pos)
+          Val1 = Data(dFswIndex1 + Pos)
+          Val2 = Data(dFswIndex2 + Pos)
         Else
-          Val1 = Data(458 + Pos - 36)
-          Val2 = Data(458 + Pos)
+          Val1 = Data(dFswIndex1 + Pos - 36)
+          Val2 = Data(dFswIndex1 + Pos)
         End If
       End If
 
@@ -197,7 +197,7 @@ Partial Public Class frmEmulator
                   ' the lowest bank and the high nibble the highest. With &H52 (banks 2 to 5),
                   ' going up from 5 gives 6, which jumps to 2.
                   BankNow = (BankNow + 1) Mod 16
-                  If BankNow > Data(534) >> 4 Or BankNow < (Data(534) And 15) Then BankNow = Data(534) And 15
+                  If BankNow > Data(dBankRange) >> 4 Or BankNow < (Data(dBankRange) And 15) Then BankNow = Data(dBankRange) And 15
 
                   If BankToggle = 0 Then bBankToggle = False
 
@@ -207,7 +207,7 @@ Partial Public Class frmEmulator
                   ' Adding 15 Mod 16 steps down without a Byte underflow. Leaving the range jumps
                   ' to the highest bank, so with &H52, 2 becomes 1 and then 5.
                   BankNow = (BankNow + 15) Mod 16
-                  If BankNow > Data(534) >> 4 Or BankNow < (Data(534) And 15) Then BankNow = Data(534) >> 4
+                  If BankNow > Data(dBankRange) >> 4 Or BankNow < (Data(dBankRange) And 15) Then BankNow = Data(dBankRange) >> 4
 
                   If BankToggle = 0 Then bBankToggle = False
 
@@ -243,7 +243,7 @@ Partial Public Class frmEmulator
               If NewBank Then        'bank toggled, reset patch to first in bank or set to bank up/down state to select next/prev patch
                 ' When bit 1 of Data(90) is set, a bank change resends the same position in the
                 ' new bank. Patch 37 gives SendPatch(8, 8, 0).
-                If bPatchSelected And (Data(90) And &H2) <> 0 Then
+                If bPatchSelected And (Data(cMfcFlags) And &H2) <> 0 Then
                   SendPatch(((PatchNow Mod 10) + 1), (((PatchNow Mod 10) + 1)), 0)        'channel change
                 End If
               End If
@@ -270,54 +270,54 @@ Partial Public Class frmEmulator
           ' Stepper settings take four bytes each from 535, with the step size at 543 + ActionNum.
           ' The stepper acts only if its first byte is at most 129, its two limits differ and its
           ' step is nonzero.
-          If Data(535 + ActionNum * 4) <= 129 And Data(536 + ActionNum * 4) <> Data(537 + ActionNum * 4) And Data(543 + ActionNum) <> 0 Then
+          If Data(dUpDown1Cc + ActionNum * 4) <= 129 And Data(dUpDown1LimitDown + ActionNum * 4) <> Data(dUpDown1LimitUp + ActionNum * 4) And Data(dUpDown1Step + ActionNum) <> 0 Then
             If bIsPressed Then
               If fsw = 61 Then
-                If UpDown(ActionNum, 0) = Data(536 + ActionNum * 4) Then
+                If UpDown(ActionNum, 0) = Data(dUpDown1LimitDown + ActionNum * 4) Then
                   ' At a limit, the value wraps to the other limit only if the stepper's bit (6 or
                   ' 7) in Data(97) is set. Otherwise it stays put.
-                  If (Data(97) >> (6 + ActionNum)) And 1 Then
-                    UpDown(ActionNum, 0) = Data(537 + ActionNum * 4)
+                  If (Data(cPatchSettings) >> (6 + ActionNum)) And 1 Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitUp + ActionNum * 4)
                   End If
-                ElseIf Data(536 + ActionNum * 4) < Data(537 + ActionNum * 4) Then
+                ElseIf Data(dUpDown1LimitDown + ActionNum * 4) < Data(dUpDown1LimitUp + ActionNum * 4) Then
                   ' The test runs before subtracting so the Byte never goes below the limit. With
                   ' limits 10 to 100 and step 20, a value of 25 goes to 10.
-                  If UpDown(ActionNum, 0) <= Data(543 + ActionNum) + Data(536 + ActionNum * 4) Then
-                    UpDown(ActionNum, 0) = Data(536 + ActionNum * 4)
+                  If UpDown(ActionNum, 0) <= Data(dUpDown1Step + ActionNum) + Data(dUpDown1LimitDown + ActionNum * 4) Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitDown + ActionNum * 4)
                   Else
-                    UpDown(ActionNum, 0) -= Data(543 + ActionNum)
+                    UpDown(ActionNum, 0) -= Data(dUpDown1Step + ActionNum)
                   End If
-                ElseIf Data(536 + ActionNum * 4) > Data(537 + ActionNum * 4) Then
-                  If UpDown(ActionNum, 0) + Data(543 + ActionNum) >= Data(536 + ActionNum * 4) Then
-                    UpDown(ActionNum, 0) = Data(536 + ActionNum * 4)
+                ElseIf Data(dUpDown1LimitDown + ActionNum * 4) > Data(dUpDown1LimitUp + ActionNum * 4) Then
+                  If UpDown(ActionNum, 0) + Data(dUpDown1Step + ActionNum) >= Data(dUpDown1LimitDown + ActionNum * 4) Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitDown + ActionNum * 4)
                   Else
-                    UpDown(ActionNum, 0) += Data(543 + ActionNum)
+                    UpDown(ActionNum, 0) += Data(dUpDown1Step + ActionNum)
                   End If
                 End If
                 ' Substring(10, 6) keeps the right-hand six characters of the LCD line, so the
                 ' line must be at least 16 characters long.
                 labLcd1.Text = "Down" & (ActionNum + 1).ToString & " " & UpDown(ActionNum, 0).ToString("000") & " " & labLcd1.Text.Substring(10, 6)
-                SendAndShowCC(Data(535 + ActionNum * 4), UpDown(ActionNum, 0), "Down " & (ActionNum + 1).ToString)
+                SendAndShowCC(Data(dUpDown1Cc + ActionNum * 4), UpDown(ActionNum, 0), "Down " & (ActionNum + 1).ToString)
               Else
-                If UpDown(ActionNum, 0) = Data(537 + ActionNum * 4) Then
-                  If (Data(97) >> (6 + ActionNum)) And 1 Then
-                    UpDown(ActionNum, 0) = Data(536 + ActionNum * 4)
+                If UpDown(ActionNum, 0) = Data(dUpDown1LimitUp + ActionNum * 4) Then
+                  If (Data(cPatchSettings) >> (6 + ActionNum)) And 1 Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitDown + ActionNum * 4)
                   End If
-                ElseIf Data(536 + ActionNum * 4) < Data(537 + ActionNum * 4) Then
-                  If UpDown(ActionNum, 0) + Data(543 + ActionNum) >= Data(537 + ActionNum * 4) Then
-                    UpDown(ActionNum, 0) = Data(537 + ActionNum * 4)
+                ElseIf Data(dUpDown1LimitDown + ActionNum * 4) < Data(dUpDown1LimitUp + ActionNum * 4) Then
+                  If UpDown(ActionNum, 0) + Data(dUpDown1Step + ActionNum) >= Data(dUpDown1LimitUp + ActionNum * 4) Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitUp + ActionNum * 4)
                   Else
-                    UpDown(ActionNum, 0) += Data(543 + ActionNum)
+                    UpDown(ActionNum, 0) += Data(dUpDown1Step + ActionNum)
                   End If
-                ElseIf Data(536 + ActionNum * 4) > Data(537 + ActionNum * 4) Then
-                  If UpDown(ActionNum, 0) <= Data(543 + ActionNum) + Data(537 + ActionNum * 4) Then
-                    UpDown(ActionNum, 0) = Data(537 + ActionNum * 4)
+                ElseIf Data(dUpDown1LimitDown + ActionNum * 4) > Data(dUpDown1LimitUp + ActionNum * 4) Then
+                  If UpDown(ActionNum, 0) <= Data(dUpDown1Step + ActionNum) + Data(dUpDown1LimitUp + ActionNum * 4) Then
+                    UpDown(ActionNum, 0) = Data(dUpDown1LimitUp + ActionNum * 4)
                   Else
-                    UpDown(ActionNum, 0) -= Data(543 + ActionNum)
+                    UpDown(ActionNum, 0) -= Data(dUpDown1Step + ActionNum)
                   End If
                 End If
                 labLcd1.Text = "  Up" & (ActionNum + 1).ToString & " " & UpDown(ActionNum, 0).ToString("000") & " " & labLcd1.Text.Substring(10, 6)
-                SendAndShowCC(Data(535 + ActionNum * 4), UpDown(ActionNum, 0), "Up " & (ActionNum + 1).ToString)
+                SendAndShowCC(Data(dUpDown1Cc + ActionNum * 4), UpDown(ActionNum, 0), "Up " & (ActionNum + 1).ToString)
               End If
             Else
               ShowAll()
@@ -336,8 +336,8 @@ Partial Public Class frmEmulator
               For i = 0 To FSW_PER_PAGE * PAGE_COUNT - 1
                 If i <> Pos Then
                   If Not SendIsGroup(i) Then
-                    If Data(458 + i) = Data(458 + Pos) Then
-                      If Data(494 + i) = Data(494 + Pos) Then
+                    If Data(dFswIndex1 + i) = Data(dFswIndex1 + Pos) Then
+                      If Data(dFswIndex2 + i) = Data(dFswIndex2 + Pos) Then
                         SendToggleNow(i) = SendToggleNow(Pos)
                       End If
                     End If
@@ -437,7 +437,7 @@ Partial Public Class frmEmulator
 
     ' Sends only for indexes 1 to Data(455) and only when bit 0 of Data(90) is set. Pending
     ' requests are still reported.
-    If ind >= 1 And ind <= Data(455) And (Data(90) And 1) Then
+    If ind >= 1 And ind <= Data(dLibCount) And (Data(cMfcFlags) And 1) Then
       If TmpLibHeader(ind - 1) > 0 Then AddTextRTF("", "Library msg #" & ind.ToString & ":")
 
       For i = 0 To TmpLibHeader(ind - 1) - 1
@@ -456,20 +456,20 @@ Partial Public Class frmEmulator
             If lpInd >= 128 And lpInd <= 129 Then   'send up down
               StepperNum = lpInd And 1
               UpDown(StepperNum, 0) = bInd
-              If Data(536 + StepperNum * 4) = Data(537 + StepperNum * 4) Then
-                UpDown(StepperNum, 0) = Data(536 + StepperNum * 4)
-              ElseIf Data(536 + StepperNum * 4) < Data(537 + StepperNum * 4) Then
-                If UpDown(StepperNum, 0) < Data(536 + StepperNum * 4) Or
-                UpDown(StepperNum, 0) > Data(537 + StepperNum * 4) Then
-                  UpDown(StepperNum, 0) = Data(538 + StepperNum * 4)
+              If Data(dUpDown1LimitDown + StepperNum * 4) = Data(dUpDown1LimitUp + StepperNum * 4) Then
+                UpDown(StepperNum, 0) = Data(dUpDown1LimitDown + StepperNum * 4)
+              ElseIf Data(dUpDown1LimitDown + StepperNum * 4) < Data(dUpDown1LimitUp + StepperNum * 4) Then
+                If UpDown(StepperNum, 0) < Data(dUpDown1LimitDown + StepperNum * 4) Or
+                UpDown(StepperNum, 0) > Data(dUpDown1LimitUp + StepperNum * 4) Then
+                  UpDown(StepperNum, 0) = Data(dUpDown1Start + StepperNum * 4)
                 End If
               Else
-                If UpDown(StepperNum, 0) > Data(536 + StepperNum * 4) Or
-                UpDown(StepperNum, 0) < Data(537 + StepperNum * 4) Then
-                  UpDown(StepperNum, 0) = Data(538 + StepperNum * 4)
+                If UpDown(StepperNum, 0) > Data(dUpDown1LimitDown + StepperNum * 4) Or
+                UpDown(StepperNum, 0) < Data(dUpDown1LimitUp + StepperNum * 4) Then
+                  UpDown(StepperNum, 0) = Data(dUpDown1Start + StepperNum * 4)
                 End If
               End If
-              If Data(543 + StepperNum) = 0 Then UpDown(StepperNum, 0) = Data(538 + StepperNum * 4)
+              If Data(dUpDown1Step + StepperNum) = 0 Then UpDown(StepperNum, 0) = Data(dUpDown1Start + StepperNum * 4)
               AddTextRTF("", "(Set Stepper " & StepperNum.ToString & " to value " & UpDown(StepperNum, 0).ToString & ")")
               ShowAll()
 
@@ -510,12 +510,12 @@ Partial Public Class frmEmulator
                 End If
               ElseIf lpInd = 54 Then        'bank down
                 BankNow = (BankNow + 15) Mod 16
-                If BankNow > Data(534) >> 4 Or BankNow < (Data(534) And 15) Then BankNow = Data(534) >> 4
+                If BankNow > Data(dBankRange) >> 4 Or BankNow < (Data(dBankRange) And 15) Then BankNow = Data(dBankRange) >> 4
                 ShowBank()
                 AddTextRTF("", "(Bank Down)")
               ElseIf lpInd = 55 Then        'bank up
                 BankNow = (BankNow + 1) Mod 16
-                If BankNow > Data(534) >> 4 Or BankNow < (Data(534) And 15) Then BankNow = Data(534) And 15
+                If BankNow > Data(dBankRange) >> 4 Or BankNow < (Data(dBankRange) And 15) Then BankNow = Data(dBankRange) And 15
                 bBankToggle = False
                 ShowBank()
                 AddTextRTF("", "(Bank Up)")
@@ -678,9 +678,9 @@ Partial Public Class frmEmulator
     If FxInd = 9 Then
       DefaultFxState = False
     ElseIf FxInd = 8 Then
-      DefaultFxState = Data(130 + PatchNum) And &H80
+      DefaultFxState = Data(dProgram + PatchNum) And &H80
     ElseIf FxInd < 8 Then
-      DefaultFxState = (Data(290 + PatchNum) >> FxInd) And 1
+      DefaultFxState = (Data(dEffectsInit + PatchNum) >> FxInd) And 1
     End If
   End Function
 

@@ -57,7 +57,7 @@ Partial Public Class frmEmulator
             SendIsToggle(i) = False
          Else
             SendIsGroup(i) = False
-            SendIsToggle(i) = (Data(458 + i) = &HBF)
+            SendIsToggle(i) = (Data(dFswIndex1 + i) = &HBF)
          End If
          SendToggleNow(i) = False
          SendTogglePrev(i) = False
@@ -77,7 +77,7 @@ Partial Public Class frmEmulator
          PageExists(i) = False
          For j = 0 To FSW_PER_PAGE - 1
             ' A page exists when any of its switch code bytes is nonzero.
-            If Data(458 + i * FSW_PER_PAGE + j) Then
+            If Data(dFswIndex1 + i * FSW_PER_PAGE + j) Then
                PageExists(i) = True
                Exit For
             End If
@@ -89,7 +89,7 @@ Partial Public Class frmEmulator
          For j = 0 To 4
             ' Each page name is 5 bytes from Data(547). A name made only of spaces (32) counts as
             ' no name. Page 2 uses bytes 557 to 561.
-            If Data(547 + j + i * 5) <> 32 Then
+            If Data(ePageNames + j + i * 5) <> 32 Then
                HasPageName(i) = True
                Exit For
             End If
@@ -332,15 +332,15 @@ Partial Public Class frmEmulator
 
    Private Sub ShowAssignment(ByVal lab1 As Label, ByVal lab2 As Label)
 
-      Dim FASTBNKS As Boolean = Data(90) And &H1
+      Dim FASTBNKS As Boolean = Data(cMfcFlags) And &H1
 
       ' Each switch has two bytes, Data(458 + n) and Data(494 + n). The low 6 bits of each are the
       ' action code and its data, and the top 2 bits are the combine mode and the qualifier.
       Dim FunCodeSw As Int32 = GetFswIndex(lab1.Tag)
-      Dim iSwTypeAfx As Int32 = Data(458 + FunCodeSw) And &H3F
-      Dim iSwTypeO As Int32 = Data(458 + FunCodeSw) And &HC0
-      Dim iSwDataAfx As Int32 = Data(494 + FunCodeSw) And &H3F
-      Dim iSwTypeQnPh As Int32 = Data(494 + FunCodeSw) And &HC0
+      Dim iSwTypeAfx As Int32 = Data(dFswIndex1 + FunCodeSw) And &H3F
+      Dim iSwTypeO As Int32 = Data(dFswIndex1 + FunCodeSw) And &HC0
+      Dim iSwDataAfx As Int32 = Data(dFswIndex2 + FunCodeSw) And &H3F
+      Dim iSwTypeQnPh As Int32 = Data(dFswIndex2 + FunCodeSw) And &HC0
       Dim bAlTogether As Boolean = False
 
       ' Hidden first, so lab2 shows only when a branch below sets it.
@@ -426,7 +426,7 @@ Partial Public Class frmEmulator
                   lab2.Visible = True
                End If
             ElseIf iSwTypeAfx = 27 Then
-               lab1.Text = "Relays " & RelayString(Data(494 + FunCodeSw))
+               lab1.Text = "Relays " & RelayString(Data(dFswIndex2 + FunCodeSw))
             ElseIf iSwTypeAfx >= 28 Then
                ' The low 2 bits pick the relay, so code 29 shows "Relay 2".
                lab1.Text = "Relay " & ((iSwTypeAfx And &H3) + 1).ToString

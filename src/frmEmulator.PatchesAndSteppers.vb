@@ -50,7 +50,7 @@ Partial Public Class frmEmulator
             Chan = CByte(Actual(2) And &HF)
             ' With bit 4 of Data(90) set, every saved state is swapped with the current one, so
             ' the returned-to patch gets its old FX, up/down and send states back.
-            If Data(90) And 4 Then  ' true for Set Patch (including all 2-button options at Rev 6+)
+            If Data(cMfcFlags) And 4 Then  ' true for Set Patch (including all 2-button options at Rev 6+)
                 ' switch back to previous patch
                 For i = 0 To 9
                     TempBool = FxPrev(i)
@@ -76,7 +76,7 @@ Partial Public Class frmEmulator
                 SetDefaultFx(True, True, PatchNow)
                 InitUpDown(True)
             End If
-            If Data(90) And &H80 Then
+            If Data(cMfcFlags) And &H80 Then
                 ' Two pedals are swapped, or three when HAS_ONBOARD_PEDAL is set.
                 For i = 0 To CInt(IIf(HAS_ONBOARD_PEDAL, 2, 1))
                     temp = PedalPrev(i)
@@ -84,7 +84,7 @@ Partial Public Class frmEmulator
                     PedalNow(i) = temp
                 Next
             End If
-            If Data(90) And 8 Then ' true for Set Patch
+            If Data(cMfcFlags) And 8 Then ' true for Set Patch
                 ' The bank follows the patch: patch 47 is in bank 4.
                 BankNow = CByte(PatchNow \ 10)
                 ShowBank()
@@ -98,30 +98,30 @@ Partial Public Class frmEmulator
                 ' A nonzero Data(104) keeps the patch inside the current bank. The low nibble is
                 ' the lowest slot and the high nibble the highest. With &H72 in bank 3, going up
                 ' from 37 gives slot 8, which wraps to slot 2, so the patch is 32.
-                If Data(104) Then ' fix a min and max bank
+                If Data(cPatchRange) Then ' fix a min and max bank
                     NewPatch = CByte(NewPatch Mod 10)
-                    If (NewPatch > (Data(104) >> 4)) Or (NewPatch < (Data(104) And &HF)) Then NewPatch = CByte(Data(104) And &HF)
+                    If (NewPatch > (Data(cPatchRange) >> 4)) Or (NewPatch < (Data(cPatchRange) And &HF)) Then NewPatch = CByte(Data(cPatchRange) And &HF)
                     NewPatch = CByte(NewPatch + BankNow * 10)
                 Else
                     ' The low nibble of Data(534) is the first allowed bank and the high nibble is
                     ' the last. With &H52, going up from patch 59 gives 60, whose bank 6 is out of
                     ' range, so it wraps to patch 20.
-                    If ((NewPatch \ 10) > (Data(534) >> 4)) Or ((NewPatch \ 10) < (Data(534) And &HF)) Then NewPatch = CByte((Data(534) And &HF) * 10)
+                    If ((NewPatch \ 10) > (Data(dBankRange) >> 4)) Or ((NewPatch \ 10) < (Data(dBankRange) And &HF)) Then NewPatch = CByte((Data(dBankRange) And &HF) * 10)
                     BankNow = CByte(NewPatch \ 10)
                 End If
             ElseIf action = 13 Then
                 ' 2-Button Mode, BS1 at Prev, Patch -1
                 NewPatch = CByte((PatchNow + 159) Mod 160)
-                If Data(104) Then ' fix a min and max bank
+                If Data(cPatchRange) Then ' fix a min and max bank
                     NewPatch = CByte(NewPatch Mod 10)
                     ' Going down below the lowest slot wraps to the highest slot. With &H72, going
                     ' down from slot 2 gives 1, which wraps to 7.
-                    If (NewPatch > (Data(104) >> 4)) Or (NewPatch < (Data(104) And &HF)) Then NewPatch = CByte(Data(104) >> 4)
+                    If (NewPatch > (Data(cPatchRange) >> 4)) Or (NewPatch < (Data(cPatchRange) And &HF)) Then NewPatch = CByte(Data(cPatchRange) >> 4)
                     NewPatch = CByte(NewPatch + BankNow * 10)
                 Else
                     ' Going down past the first bank wraps to the last patch of the last bank.
                     ' With &H52, going down from patch 20 gives 19, which wraps to 59.
-                    If ((NewPatch \ 10) > (Data(534) >> 4)) Or ((NewPatch \ 10) < (Data(534) And &HF)) Then NewPatch = CByte(((Data(534) >> 4) * 10) + 9)
+                    If ((NewPatch \ 10) > (Data(dBankRange) >> 4)) Or ((NewPatch \ 10) < (Data(dBankRange) And &HF)) Then NewPatch = CByte(((Data(dBankRange) >> 4) * 10) + 9)
                     BankNow = CByte(NewPatch \ 10)
                 End If
             ElseIf (bytAction2 And &HC0) = 64 Then
@@ -163,7 +163,7 @@ Partial Public Class frmEmulator
                 ' A move to another bank, when the bank does not follow the patch, resets to
                 ' default states. Otherwise the current states are saved so a return can restore
                 ' them.
-                If (Data(90) And 8) = 0 And Not (PatchPrev \ 10 = NewPatch \ 10) Then
+                If (Data(cMfcFlags) And 8) = 0 And Not (PatchPrev \ 10 = NewPatch \ 10) Then
                     ' for new bank, switch back to default states
                     PatchPrev = NewPatch
                     SetDefaultFx(False, True, NewPatch)
@@ -238,20 +238,20 @@ Partial Public Class frmEmulator
         End If
         ' tells device to send block states, etc
         bAddSep = False
-        If (Data(456) And 8) <> 0 Then AddTextRTF("", "Request Axe-FX II Block States")   ' active states only
-        If (Data(456) And 16) <> 0 Then AddTextRTF("", "Request Axe-FX Patch Name")
-        If (Data(90) And 64) Then AddTextRTF("", "Request Axe-FX Scene Name")
+        If (Data(dAxeFx) And 8) <> 0 Then AddTextRTF("", "Request Axe-FX II Block States")   ' active states only
+        If (Data(dAxeFx) And 16) <> 0 Then AddTextRTF("", "Request Axe-FX Patch Name")
+        If (Data(cMfcFlags) And 64) Then AddTextRTF("", "Request Axe-FX Scene Name")
         ' Runs only if no page was shown above, the low 3 bits of Data(97) are nonzero and bit 1
         ' of Data(90) is set. The page is (n - 1) And 3, so n = 3 shows page 2 and n = 5 wraps to
         ' page 0.
-        If (CInt(Not bShowPage And ((Data(97) And &H7) <> 0)) And (Data(90) And 1)) Then ShowPage(((Data(97) And &H7) - 1) And 3)
+        If (CInt(Not bShowPage And ((Data(cPatchSettings) And &H7) <> 0)) And (Data(cMfcFlags) And 1)) Then ShowPage(((Data(cPatchSettings) And &H7) - 1) And 3)
         ShowAll()
     End Sub
     ' Sends what a patch change sends, in the order frmPcEvents shows: the patch's program first,
     ' then the four events in the order that Data(457) holds, then the pedal and heel resets.
     Private Sub SendPatchMessages(bSendMidi As Boolean, SendNewPatches() As Byte, bSendUpDown As Boolean)
         Dim i, p, s, flags As Integer
-        Dim pnum As Byte = CByte(Data(130 + PatchNow) And &H7F) ' bit 7 is FX9's default state
+        Dim pnum As Byte = CByte(Data(dProgram + PatchNow) And &H7F) ' bit 7 is FX9's default state
         Dim strPedal As String
 
         ' FIRST: the patch's program
@@ -266,15 +266,15 @@ Partial Public Class frmEmulator
         End If
 
         For s = 0 To 3
-            Select Case (Data(457) >> (2 * s)) And 3
+            Select Case (Data(dPcEvents) >> (2 * s)) And 3
                 Case 0 ' Pause
-                    If Data(450) > 0 Then
-                        AddTextRTF("", "(Pause " & Plural(Data(450), "millisecond", "s") & ")")
-                        Threading.Thread.Sleep(Data(450))
+                    If Data(dPcPause) > 0 Then
+                        AddTextRTF("", "(Pause " & Plural(Data(dPcPause), "millisecond", "s") & ")")
+                        Threading.Thread.Sleep(Data(dPcPause))
                     End If
                 Case 1 ' Steppers, then the patch CC/Library/Relay message
                     For i = 0 To DEF_UPDOWN_COUNT - 1
-                        If bSendUpDown Or ((Data(97) >> (4 + i)) And 1) Then SendAndShowCC(Data(535 + 4 * i), UpDown(i, 0), "Stepper " & (i + 1).ToString)
+                        If bSendUpDown Or ((Data(cPatchSettings) >> (4 + i)) And 1) Then SendAndShowCC(Data(dUpDown1Cc + 4 * i), UpDown(i, 0), "Stepper " & (i + 1).ToString)
                     Next
                     SendAndShowCC(Actual(5), Actual(6), "Patch CC")
                 Case 2 ' Effect resets
@@ -487,7 +487,7 @@ Partial Public Class frmEmulator
             UpDown(0, 1) = UpDown(0, 0)
             UpDown(1, 1) = UpDown(1, 0)
         End If
-        UpDown(0, 0) = Data(538)
+        UpDown(0, 0) = Data(dUpDown1Start)
         UpDown(1, 0) = Data(542)
         If bInitAll Then
             UpDown(0, 1) = UpDown(0, 0)

@@ -49,14 +49,14 @@ Partial Public Class frmEmulator
     ''' Field initializers run when the form is constructed, so Data must already hold the preset by
     ''' then. The low nibble of Data(534) gives a range of 0 to 15.
     ''' </summary>
-    Private BankNow As Byte = (Data(534) And &HF)   'Store bank 0 - 9 (based on 0) from preset
+    Private BankNow As Byte = (Data(dBankRange) And &HF)   'Store bank 0 - 9 (based on 0) from preset
     Private bBankToggle As Boolean = False
     ''' <summary>
     ''' This depends on BankNow being declared above it, because initializers run in declaration
     ''' order. If Data(104) is zero, the patch is the first one in the bank. Example: bank 3 with
     ''' Data(104) = &amp;H25 gives 30 + 5 = 35.
     ''' </summary>
-    Private PatchNow As Byte = ((BankNow * 10) + IIf(Data(104), Data(104) And &HF, 0))  'Store patch 0 - 99 (based on 0) from preset
+    Private PatchNow As Byte = ((BankNow * 10) + IIf(Data(cPatchRange), Data(cPatchRange) And &HF, 0))  'Store patch 0 - 99 (based on 0) from preset
     ''' <summary>
     ''' Starting equal to PatchNow means no patch change is seen before the first selection.
     ''' </summary>

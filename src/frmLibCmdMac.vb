@@ -52,7 +52,7 @@ Public Class frmLibCmdMac
         lstPage.Items.Add("Previous Page")
         lstPage.SelectedIndex = 0
 
-        optAxeFxScene.Enabled = (Data(456) And 7) = 3
+        optAxeFxScene.Enabled = (Data(dAxeFx) And 7) = 3
 
         LoadRelayList(lstRelay1)
         LoadRelayList(lstRelay2)

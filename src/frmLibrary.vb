@@ -30,7 +30,7 @@ Public Class frmLibrary
         ToolTip1.SetToolTip(labSpace, (1000).ToString & " bytes are available for ALL library books (and overrides), each library book can use up to " & MaxMsgBytes.ToString & " bytes")
 
         ' set maximum to slowest equipment, 30.000 ms = 2 bpm; which is also true in Axe-FX B dual mode.
-        spnTempo.Minimum = IIf(((Data(456) And 7) = 3), 24, 30)
+        spnTempo.Minimum = IIf(((Data(dAxeFx) And 7) = 3), 24, 30)
 
         'set default channels
         spnChannelPC.Value = (Data(2) And 15) + 1
@@ -341,7 +341,7 @@ Public Class frmLibrary
 
                 If abort = False Then
 
-                    If (Data(456) And 7) = 3 Then
+                    If (Data(dAxeFx) And 7) = 3 Then
 
                         sT(0) = 240 ' F0
                         sT(1) = 0   ' MFG
@@ -371,7 +371,7 @@ Public Class frmLibrary
                         sT(3) = 116
                         ' The model byte comes from the low three bits of Data(456); a value of 3
                         ' takes the shorter message above.
-                        Select Case (Data(456) And 7)
+                        Select Case (Data(dAxeFx) And 7)
                             Case 1
                                 sT(4) = 6   ' Axe-FX model
                             Case 2

@@ -8,7 +8,7 @@ Partial Public Class frmMain
 
         ' Stepper step sizes live at Data(543) and Data(544); a stored 0 is replaced by 1. This
         ' writes Data directly and does not mark the settings changed.
-        If Data(543) = 0 Then Data(543) = 1
+        If Data(dUpDown1Step) = 0 Then Data(dUpDown1Step) = 1
         If Data(544) = 0 Then Data(544) = 1
 
         scrPatchNum.Value = 0
@@ -20,7 +20,7 @@ Partial Public Class frmMain
 
         ' Bit 0 of Data(90) selects the mode. Assigning the SelectedIndex it already has raises no
         ' change event, so in that case SetMode is called directly.
-        If Data(90) And 1 Then
+        If Data(cMfcFlags) And 1 Then
            If cmbMode.SelectedIndex = 1 Then
                SetMode(True)
            Else
@@ -139,15 +139,15 @@ Partial Public Class frmMain
 
         ' The model is kept in the low 3 bits and is applied only if the list has that many
         ' entries.
-        If (Data(456) And &H7) < lstAxeFxModel.Items.Count Then lstAxeFxModel.SelectedIndex = Data(456) And &H7
+        If (Data(dAxeFx) And &H7) < lstAxeFxModel.Items.Count Then lstAxeFxModel.SelectedIndex = Data(dAxeFx) And &H7
 
-        chkAxeFxTuner.Checked = (Data(456) And &H80)
-        chkAxeFxTempoBT.Checked = (Data(456) And &H40)
-        chkAxeFxTempoTap.Checked = (Data(456) And &H20)
-        chkAxeFxBlocks.Checked = (Data(456) And &H8)
-        chkAxeFxPatchName.Checked = (Data(456) And &H10)
+        chkAxeFxTuner.Checked = (Data(dAxeFx) And &H80)
+        chkAxeFxTempoBT.Checked = (Data(dAxeFx) And &H40)
+        chkAxeFxTempoTap.Checked = (Data(dAxeFx) And &H20)
+        chkAxeFxBlocks.Checked = (Data(dAxeFx) And &H8)
+        chkAxeFxPatchName.Checked = (Data(dAxeFx) And &H10)
         ' The scene-name flag is kept in Data(90), not in Data(456) with the other Axe-Fx flags.
-        chkAxeFxSceneName.Checked = (Data(90) And &H40)
+        chkAxeFxSceneName.Checked = (Data(cMfcFlags) And &H40)
 
         bSetData = bOldSetData
 
@@ -172,62 +172,62 @@ Partial Public Class frmMain
         chkPatchBase1.Checked = (Data(2) And &H10) <> 0
 
         ' Set pin 8/9 MIDI PC reset behavior
-        chkAllowPcReset.Checked = ((Data(90) And &H20) = 0)
+        chkAllowPcReset.Checked = ((Data(cMfcFlags) And &H20) = 0)
 
         ' Set the bank name
         txtBankName.Text = RTrim(GetName(567, 9, intPage))
 
-        chkBankProgChange.Checked = (Data(90) And &H2) <> 0
+        chkBankProgChange.Checked = (Data(cMfcFlags) And &H2) <> 0
 
         ' Default patch function
-        chkPatchF1.Checked = (Data(290 + intPatch) And &H1) <> 0
-        chkPatchF2.Checked = (Data(290 + intPatch) And &H2) <> 0
-        chkPatchF3.Checked = (Data(290 + intPatch) And &H4) <> 0
-        chkPatchF4.Checked = (Data(290 + intPatch) And &H8) <> 0
-        chkPatchF5.Checked = (Data(290 + intPatch) And &H10) <> 0
-        chkPatchF6.Checked = (Data(290 + intPatch) And &H20) <> 0
-        chkPatchF7.Checked = (Data(290 + intPatch) And &H40) <> 0
-        chkPatchF8.Checked = (Data(290 + intPatch) And &H80) <> 0
-        chkPatchF9.Checked = (Data(130 + intPatch) And &H80) <> 0
+        chkPatchF1.Checked = (Data(dEffectsInit + intPatch) And &H1) <> 0
+        chkPatchF2.Checked = (Data(dEffectsInit + intPatch) And &H2) <> 0
+        chkPatchF3.Checked = (Data(dEffectsInit + intPatch) And &H4) <> 0
+        chkPatchF4.Checked = (Data(dEffectsInit + intPatch) And &H8) <> 0
+        chkPatchF5.Checked = (Data(dEffectsInit + intPatch) And &H10) <> 0
+        chkPatchF6.Checked = (Data(dEffectsInit + intPatch) And &H20) <> 0
+        chkPatchF7.Checked = (Data(dEffectsInit + intPatch) And &H40) <> 0
+        chkPatchF8.Checked = (Data(dEffectsInit + intPatch) And &H80) <> 0
+        chkPatchF9.Checked = (Data(dProgram + intPatch) And &H80) <> 0
 
         ' Set the patch peek function
-        chkBacktrackFx.Checked = (Data(90) And &H4) <> 0
-        chkBacktrackPedals.Checked = (Data(90) And &H80) <> 0
-        chkBacktrackBank.Checked = (Data(90) And &H8) <> 0
+        chkBacktrackFx.Checked = (Data(cMfcFlags) And &H4) <> 0
+        chkBacktrackPedals.Checked = (Data(cMfcFlags) And &H80) <> 0
+        chkBacktrackBank.Checked = (Data(cMfcFlags) And &H8) <> 0
 
         ' Set the bank range
-        If (Data(534) >> 4) <= (Data(534) And &HF) Then
+        If (Data(dBankRange) >> 4) <= (Data(dBankRange) And &HF) Then
 
             ' Set to the default range
             lstBankMin.SelectedIndex = 0
             lstBankMax.SelectedIndex = 14
 
-            Data(534) = &HF0
+            Data(dBankRange) = &HF0
 
         Else
 
             ' Display the range
-            lstBankMin.SelectedIndex = Data(534) And &HF
-            lstBankMax.SelectedIndex = (Data(534) >> 4) - 1
+            lstBankMin.SelectedIndex = Data(dBankRange) And &HF
+            lstBankMax.SelectedIndex = (Data(dBankRange) >> 4) - 1
 
         End If
 
         ' Set the patch range
-        If ((Data(104) >> 4) <= (Data(104) And &HF)) Or ((Data(104) >> 4) > 9) Or ((Data(104) And &HF) > 8) Then
+        If ((Data(cPatchRange) >> 4) <= (Data(cPatchRange) And &HF)) Or ((Data(cPatchRange) >> 4) > 9) Or ((Data(cPatchRange) And &HF) > 8) Then
 
             ' Set to an impossible patch (0 to 0)
             chkPatchRange.Checked = False
             lstPatchMin.SelectedIndex = 0
             lstPatchMax.SelectedIndex = 8
 
-            Data(104) = 0
+            Data(cPatchRange) = 0
 
         Else
 
             ' Display the range
             chkPatchRange.Checked = True
-            lstPatchMin.SelectedIndex = Data(104) And &HF
-            lstPatchMax.SelectedIndex = (Data(104) >> 4) - 1
+            lstPatchMin.SelectedIndex = Data(cPatchRange) And &HF
+            lstPatchMax.SelectedIndex = (Data(cPatchRange) >> 4) - 1
 
         End If
 
@@ -240,14 +240,14 @@ Partial Public Class frmMain
 
                 labPatchPC.Text = "Library Book Number:"
 
-                spnMidiPC.Value = (Data(130 + intPatch) And &H7F) + (1)
+                spnMidiPC.Value = (Data(dProgram + intPatch) And &H7F) + (1)
 
             Case 131
 
                 ' Actual is read after GetPatchType has called GetPatchOverrides.
                 labPatchPC.Text = "CC:" & Actual(4).ToString & " Value:"
 
-                spnMidiPC.Value = Data(130 + intPatch) And &H7F
+                spnMidiPC.Value = Data(dProgram + intPatch) And &H7F
 
             Case Else
 
@@ -255,7 +255,7 @@ Partial Public Class frmMain
 
                 ' The stored number is 0-based; it is shown one higher when patch numbering starts
                 ' at 1.
-                spnMidiPC.Value = (Data(130 + intPatch) And &H7F) + IIf(chkPatchBase1.Checked, 1, 0)
+                spnMidiPC.Value = (Data(dProgram + intPatch) And &H7F) + IIf(chkPatchBase1.Checked, 1, 0)
 
         End Select
 
@@ -278,7 +278,7 @@ Partial Public Class frmMain
         bSetData = False
         spnMidiPC.Maximum = intBase + 127
         spnMidiPC.Minimum = intBase
-        If bReload Then spnMidiPC.Value = (Data(130 + scrPatchNum.Value) And &H7F) + intBase
+        If bReload Then spnMidiPC.Value = (Data(dProgram + scrPatchNum.Value) And &H7F) + intBase
         bSetData = bOldSetData
 
     End Sub
@@ -301,9 +301,9 @@ Partial Public Class frmMain
             ShowPcSettings(872 + (bytPc - 1) * 2)
         End If
 
-        lstPcGotoPage.SelectedIndex = Data(97) And &H7
+        lstPcGotoPage.SelectedIndex = Data(cPatchSettings) And &H7
 
-        spnWaitAfterPC.Value = Data(450)
+        spnWaitAfterPC.Value = Data(dPcPause)
 
         bSetData = bOldSetData
 
@@ -340,15 +340,15 @@ Partial Public Class frmMain
         ' The start value is range-checked below against the spinner limits, so the range has to
         ' be set first.
         SetUpDownStartRange(True)
-        spnUpDownStep.Value = Data(543 + scrUpDown.Value)
+        spnUpDownStep.Value = Data(dUpDown1Step + scrUpDown.Value)
 
         If Data(intAddr + 3) >= spnUpDownStart.Minimum And Data(intAddr + 3) <= spnUpDownStart.Maximum Then
             spnUpDownStart.Value = Data(intAddr + 3)
         End If
         ' Stepper n keeps its send-start flag in bit 4+n and its loop flag in bit 6+n of Data(97);
         ' stepper 1 uses bits 4 and 6, stepper 2 uses bits 5 and 7.
-        chkUpDownStartSend.Checked = ((Data(97) >> ((4 + scrUpDown.Value) And 7)) And 1)
-        chkUpDownLoop.Checked = ((Data(97) >> ((6 + scrUpDown.Value) And 7)) And 1)
+        chkUpDownStartSend.Checked = ((Data(cPatchSettings) >> ((4 + scrUpDown.Value) And 7)) And 1)
+        chkUpDownLoop.Checked = ((Data(cPatchSettings) >> ((6 + scrUpDown.Value) And 7)) And 1)
 
         bSetData = bOldSetData
 
@@ -467,7 +467,7 @@ Partial Public Class frmMain
         ' Get the last byte (XY)
         bytXY = Data(intAddr + 6)
 
-        chkToggleMomentary.Checked = Data(90) And &H10
+        chkToggleMomentary.Checked = Data(cMfcFlags) And &H10
 
         Select Case bytEff
 
@@ -855,11 +855,11 @@ Partial Public Class frmMain
 
                 ' Calibration pairs start at Data(2042+n*2); a minimum is shown only below &H80
                 ' and a maximum only above &H7F.
-                If Data(2042 + intInd * 2) < &H80 Then
-                    spnPedalAdcMin.Value = Data(2042 + intInd * 2)
+                If Data(ePedal0Min + intInd * 2) < &H80 Then
+                    spnPedalAdcMin.Value = Data(ePedal0Min + intInd * 2)
                 End If
-                If Data(2042 + intInd * 2 + 1) > &H7F Then
-                    spnPedalAdcMax.Value = Data(2042 + intInd * 2 + 1)
+                If Data(ePedal0Min + intInd * 2 + 1) > &H7F Then
+                    spnPedalAdcMax.Value = Data(ePedal0Min + intInd * 2 + 1)
                 End If
 
             End If

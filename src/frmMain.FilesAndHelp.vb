@@ -183,21 +183,21 @@ Partial Public Class frmMain
                 chkSavePatchFx.Checked = bFxChk
                 ' More than 250 books is treated as bad data: the count is zeroed and no books are
                 ' decoded.
-                If Data(455) > 250 Then
-                    MessageBox.Show("Found " & Data(455).ToString & " library books, there should not be more than " & 250.ToString, _
+                If Data(dLibCount) > 250 Then
+                    MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, there should not be more than " & 250.ToString, _
                                     My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Data(455) = 0
+                    Data(dLibCount) = 0
                 Else
-                    For i = 0 To Data(455) - 1
-                        TmpLibHeader(i) = Data(1042 + i)
+                    For i = 0 To Data(dLibCount) - 1
+                        TmpLibHeader(i) = Data(eLibMessages + i)
                     Next i
-                    TotalLibBytes = Data(455)
+                    TotalLibBytes = Data(dLibCount)
                     ' Layout is one length byte per book from 1042, then the books back to back.
                     ' Example: books of 3 and 4 bytes take headers 1042-1043 and data 1044-1050,
                     ' and the overrides start at 1051.
-                    For CurrentLibrary = 0 To Data(455) - 1
+                    For CurrentLibrary = 0 To Data(dLibCount) - 1
                         For i = 0 To TmpLibHeader(CurrentLibrary) - 1
-                            TmpLibData(CurrentLibrary, i) = Data(1042 + TotalLibBytes + i)
+                            TmpLibData(CurrentLibrary, i) = Data(eLibMessages + TotalLibBytes + i)
                         Next i
                         TotalLibBytes += TmpLibHeader(CurrentLibrary)
                     Next CurrentLibrary
@@ -205,16 +205,16 @@ Partial Public Class frmMain
                 ' Overrides start right after the last library byte; if the book count was
                 ' rejected, TotalLibBytes is still 0 and they start at 1042.
                 OvrBuffLen = 1042 + TotalLibBytes
-                If Data(454) > 250 Then
-                    MessageBox.Show("Found " & Data(454).ToString & " overrides, there should not be more than " & 250.ToString, _
+                If Data(dOvrCount) > 250 Then
+                    MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, there should not be more than " & 250.ToString, _
                                     My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Data(454) = 0
+                    Data(dOvrCount) = 0
                 Else
-                    For i = 0 To Data(454) - 1
+                    For i = 0 To Data(dOvrCount) - 1
                         TmpOvrHeader(i) = Data(OvrBuffLen + i)
                     Next i
-                    TotalLibBytes = Data(454)
-                    For CurrentLibrary = 0 To Data(454) - 1
+                    TotalLibBytes = Data(dOvrCount)
+                    For CurrentLibrary = 0 To Data(dOvrCount) - 1
                         ' The low three bits give the effect list length, 7 meaning 8, and bit 3
                         ' adds one more byte; SaveFile uses the same rule, so both must change
                         ' together.
@@ -241,7 +241,7 @@ Partial Public Class frmMain
 
                 ' Bit 0 of byte 90 decides whether the description side file is read here and
                 ' written by SaveFile.
-                If (Data(90) And 1) <> 0 Then
+                If (Data(cMfcFlags) And 1) <> 0 Then
                     'Does have a .nfo file
                     DescFileRead()
                 End If
@@ -325,7 +325,7 @@ Partial Public Class frmMain
         Dim NumPatches As Integer
         Dim TmpLibBookLen As Integer
         Dim LastAddr As Integer = 1041
-        Dim bSavePatchFx As Boolean = (Data(90) And 1) <> 0
+        Dim bSavePatchFx As Boolean = (Data(cMfcFlags) And 1) <> 0
         Dim x As Integer
         Try
             objFileOut = New StreamWriter(strFileName)
@@ -336,18 +336,18 @@ Partial Public Class frmMain
 
             'We already have data written to data arrays, need to put this into the file
             'First save libraries
-            If Data(455) > 250 Then
-                MessageBox.Show("Found " & Data(455).ToString & " library books, should not be more than " & 250.ToString, _
+            If Data(dLibCount) > 250 Then
+                MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, should not be more than " & 250.ToString, _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Data(455) = 0
+                Data(dLibCount) = 0
             Else
-                For i = 0 To Data(455) - 1
-                    Data(1042 + i) = TmpLibHeader(i)
+                For i = 0 To Data(dLibCount) - 1
+                    Data(eLibMessages + i) = TmpLibHeader(i)
                 Next i
-                OffSet = Data(455)
-                For i = 0 To Data(455) - 1
+                OffSet = Data(dLibCount)
+                For i = 0 To Data(dLibCount) - 1
                     For x = 0 To TmpLibHeader(i) - 1
-                        Data(1042 + OffSet + x) = TmpLibData(i, x)
+                        Data(eLibMessages + OffSet + x) = TmpLibData(i, x)
                     Next x
                     OffSet += TmpLibHeader(i)
                 Next i
@@ -355,16 +355,16 @@ Partial Public Class frmMain
             TmpLibBookLen = 1042 + OffSet
             'Now save the overrides
             OffSet = 0
-            If Data(454) > 250 Then
-                MessageBox.Show("Found " & Data(454).ToString & " overrides, should not be more than " & 250.ToString, _
+            If Data(dOvrCount) > 250 Then
+                MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, should not be more than " & 250.ToString, _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Data(454) = 0
+                Data(dOvrCount) = 0
             Else
-                For i = 0 To Data(454) - 1
+                For i = 0 To Data(dOvrCount) - 1
                     Data(TmpLibBookLen + i) = TmpOvrHeader(i)
                 Next i
-                OffSet = Data(454)
-                For i = 0 To Data(454) - 1
+                OffSet = Data(dOvrCount)
+                For i = 0 To Data(dOvrCount) - 1
                     ' Same length rules as OpenFileNow: low bits of 7 mean 8 effect bytes, bit 3
                     ' adds one, and a patch nibble of 15 means 20 patch bytes.
                     ArrInd = TmpOvrHeader(i) And &H7 : If ArrInd = 7 Then ArrInd += 1
@@ -454,7 +454,7 @@ Partial Public Class frmMain
                                        Val2HexPair((2042 + i * 2) \ &H100) & _
                                        Val2HexPair((2042 + i * 2) And &HFF) & _
                                        "00" & _
-                                       Val2HexPair(Data(2042 + i * 2)) & _
+                                       Val2HexPair(Data(ePedal0Min + i * 2)) & _
                                        Val2HexPair(Data(2043 + i * 2))
                         strInputLine &= CheckSum(strInputLine)
                         objFileOut.WriteLine(":" & strInputLine)
@@ -629,12 +629,12 @@ Partial Public Class frmMain
                 objFileOut.WriteLine("[LIBRARY]")
                 ' Only descriptions up to the current book and override counts are written, with
                 ' numbers padded to three digits as DescFileRead expects.
-                For i = 1 To Data(455)
+                For i = 1 To Data(dLibCount)
                     If DescLib(i) <> "" Then objFileOut.WriteLine(i.ToString("000") & "=" & DescLib(i))
                 Next i
                 objFileOut.WriteLine("")
                 objFileOut.WriteLine("[OVERRIDES]")
-                For i = 1 To Data(454)
+                For i = 1 To Data(dOvrCount)
                     If DescOvr(i) <> "" Then objFileOut.WriteLine(i.ToString("000") & "=" & DescOvr(i))
                 Next i
                 objFileOut.Close()

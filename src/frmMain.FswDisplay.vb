@@ -386,16 +386,16 @@ Partial Public Class frmMain
         EditFsw = GetFswIndex(but.Text)
 
         ' get operator for selected fsw
-        Dim n1 As Integer = Data(458 + EditFsw) And &H3F
+        Dim n1 As Integer = Data(dFswIndex1 + EditFsw) And &H3F
         ' Each operator byte holds the action code (0–63) in its low six bits and its flags in the
         ' top two.
-        Dim f1 As Integer = Data(458 + EditFsw) And &HC0
+        Dim f1 As Integer = Data(dFswIndex1 + EditFsw) And &HC0
 
         ' get menu for selected fsw
-        Dim n2 As Integer = Data(494 + EditFsw) And &H3F
+        Dim n2 As Integer = Data(dFswIndex2 + EditFsw) And &H3F
         ' The menu block starts 36 bytes after the operator block, which fits 12 switches × 3
         ' pages. EditFsw must stay below 36 or the first read lands in the menu block.
-        Dim f2 As Integer = Data(494 + EditFsw) And &HC0
+        Dim f2 As Integer = Data(dFswIndex2 + EditFsw) And &HC0
 
         Dim bHisPaging As Boolean = False
 
@@ -418,7 +418,7 @@ Partial Public Class frmMain
 
         ' Bit 0 of Data(90) gates all per-action restrictions. When it is clear, every
         ' second-stage menu stays enabled.
-        If (Data(90) And &H1) <> 0 Then
+        If (Data(cMfcFlags) And &H1) <> 0 Then
 
             Select Case GetFswActionType(n1)
                 Case FswActionType.None
@@ -499,7 +499,7 @@ Partial Public Class frmMain
         If but.Text = "Pedal" Then
 
             ' page led if Pedal doesn't have a page change set as a tap (page led display on tap is handled at download)
-            If (Data(530 + tabFswPage.SelectedIndex) And &H7) = 0 Or (Data(530 + tabFswPage.SelectedIndex) >> 4 <> &HF) Then mnuFswPageLedFlashing.Enabled = False
+            If (Data(dPageLeds + tabFswPage.SelectedIndex) And &H7) = 0 Or (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4 <> &HF) Then mnuFswPageLedFlashing.Enabled = False
 
         Else
             'page led if tap is not ...
@@ -512,7 +512,7 @@ Partial Public Class frmMain
                 mnuFswPageLed.Enabled = False
             Else
                 'page led if a tap is a page change
-                If (Data(530 + tabFswPage.SelectedIndex) And &H7) = 0 Or (Data(530 + tabFswPage.SelectedIndex) >> 4 <> EditFsw Mod FSW_PER_PAGE) Then mnuFswPageLedFlashing.Enabled = False
+                If (Data(dPageLeds + tabFswPage.SelectedIndex) And &H7) = 0 Or (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4 <> EditFsw Mod FSW_PER_PAGE) Then mnuFswPageLedFlashing.Enabled = False
             End If
             ' Only the Pedal can select the four extra colours. They are also hidden on every
             ' model except TB-6P and TB-11P.
@@ -559,20 +559,20 @@ Partial Public Class frmMain
             ' The page LED byte sits at 530 + page. Bits 0–2 hold the colour (0 = none), bit 3 the
             ' flashing flag, and the high nibble the switch position that owns it (&HF = Pedal).
             ' For example, &H3A is green, flashing, at position 3.
-            If (Data(530 + tabFswPage.SelectedIndex) And &H7) = 0 Then
+            If (Data(dPageLeds + tabFswPage.SelectedIndex) And &H7) = 0 Then
                 mnuFswPageLedNone.Checked = True
             Else
                 ' A colour is only ticked if the byte belongs to this switch. Otherwise nothing in
                 ' the LED submenu is checked.
-                If but.Text = "Pedal" And (Data(530 + tabFswPage.SelectedIndex) >> 4) = &HF Then
-                    CheckPageLed(Data(530 + tabFswPage.SelectedIndex) And &H7)
-                    mnuFswPageLedFlashing.Checked = (Data(530 + tabFswPage.SelectedIndex) And &H8) = &H8
+                If but.Text = "Pedal" And (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = &HF Then
+                    CheckPageLed(Data(dPageLeds + tabFswPage.SelectedIndex) And &H7)
+                    mnuFswPageLedFlashing.Checked = (Data(dPageLeds + tabFswPage.SelectedIndex) And &H8) = &H8
                 Else
                     ' EditFsw Mod FSW_PER_PAGE is the switch's position on its page. For example,
                     ' with FSW_PER_PAGE 8, EditFsw 13 gives 5.
-                    If (Data(530 + tabFswPage.SelectedIndex) >> 4) = EditFsw Mod FSW_PER_PAGE Then
-                        CheckPageLed(Data(530 + tabFswPage.SelectedIndex) And &H7)
-                        mnuFswPageLedFlashing.Checked = (Data(530 + tabFswPage.SelectedIndex) And &H8) = &H8
+                    If (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = EditFsw Mod FSW_PER_PAGE Then
+                        CheckPageLed(Data(dPageLeds + tabFswPage.SelectedIndex) And &H7)
+                        mnuFswPageLedFlashing.Checked = (Data(dPageLeds + tabFswPage.SelectedIndex) And &H8) = &H8
                     End If
                 End If
             End If

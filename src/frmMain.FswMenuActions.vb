@@ -24,11 +24,11 @@ Partial Public Class frmMain
 
         ' Each switch has two bytes. The low 6 bits hold the action code, and bits 64/128 are
         ' logic flags (64 = OR hold, 128 = AND hold, 192 = Also/set-bank).
-        iFswControlType = Data(458 + EditFsw) And 63
-        iFswControlLowValue = Data(494 + EditFsw) And 63
+        iFswControlType = Data(dFswIndex1 + EditFsw) And 63
+        iFswControlLowValue = Data(dFswIndex2 + EditFsw) And 63
 
-        iFswPrimaryLogic = Data(458 + EditFsw) And 192
-        iFswSecondaryAction = Data(494 + EditFsw) And 192
+        iFswPrimaryLogic = Data(dFswIndex1 + EditFsw) And 192
+        iFswSecondaryAction = Data(dFswIndex2 + EditFsw) And 192
 
         'Decode selection
 
@@ -45,15 +45,15 @@ Partial Public Class frmMain
                 iFswAction = CInt(sender.Tag) + 1
                 ' The page LED byte keeps its owning switch in the high nibble. Assigning a patch
                 ' to that switch (unless it is the onboard pedal) resets the page LED.
-                If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
+                If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
         End Select 'sender.tag
 
         'Check if Toggle is allowed
-        If (Data(90) And 1) = 0 Then
+        If (Data(cMfcFlags) And 1) = 0 Then
             ' Data(90) bit 0 off means toggling is not allowed, so the flags and secondary byte
             ' are always dropped.
-            SetData((458 + EditFsw), CByte(iFswAction))         'Set Footswitch to perform Patch Action
-            SetData((494 + EditFsw), 0)                         'Clear second part of assignment
+            SetData((dFswIndex1 + EditFsw), CByte(iFswAction))         'Set Footswitch to perform Patch Action
+            SetData((dFswIndex2 + EditFsw), 0)                         'Clear second part of assignment
             'Ignore rest of code
         Else 'If toggle allowed...
 
@@ -65,31 +65,31 @@ Partial Public Class frmMain
                 ' The new patch is the same as the stored toggle target, so a toggle would go
                 ' nowhere and a plain assignment is written instead.
                 If iFswAction = iFswControlLowValue Then
-                    SetData((458 + EditFsw), CByte(iFswAction))     'Set Footswitch to perform Patch Action
-                    SetData((494 + EditFsw), 0)                     'Clear second part of assignment (Needed?)
+                    SetData((dFswIndex1 + EditFsw), CByte(iFswAction))     'Set Footswitch to perform Patch Action
+                    SetData((dFswIndex2 + EditFsw), 0)                     'Clear second part of assignment (Needed?)
 
                 ElseIf (iFswSecondaryAction And 64) <> 0 Then
                     ' Secondary bit 64 marks a bank/patch pair from the Bank/Patch dialog, which a
                     ' single patch replaces outright.
-                    SetData((458 + EditFsw), CByte(iFswAction))     'Set Footswitch to perform Patch Action
-                    SetData((494 + EditFsw), 0)                     'Clear second part of assignment (Needed?)
+                    SetData((dFswIndex1 + EditFsw), CByte(iFswAction))     'Set Footswitch to perform Patch Action
+                    SetData((dFswIndex2 + EditFsw), 0)                     'Clear second part of assignment (Needed?)
 
                 Else
 
                     ' Patches 1..10 keep the whole secondary byte, including bit 128. Codes 11..13
                     ' rewrite it with only its low 6 bits.
                     If iFswAction <= 10 Then
-                        SetData((458 + EditFsw), CByte(iFswAction Or iFswPrimaryLogic))     'Set Footswitch to perform Patch Action and allow toggle
+                        SetData((dFswIndex1 + EditFsw), CByte(iFswAction Or iFswPrimaryLogic))     'Set Footswitch to perform Patch Action and allow toggle
                     Else
-                        SetData((458 + EditFsw), CByte(iFswAction Or iFswPrimaryLogic))    'Set Footswitch to perform Patch Action and allow toggle
-                        SetData((494 + EditFsw), CByte(iFswControlLowValue))               'Set second part of assignment
+                        SetData((dFswIndex1 + EditFsw), CByte(iFswAction Or iFswPrimaryLogic))    'Set Footswitch to perform Patch Action and allow toggle
+                        SetData((dFswIndex2 + EditFsw), CByte(iFswControlLowValue))               'Set second part of assignment
                     End If
 
                 End If
 
             Else 'Toggle not previously assigned
-                SetData((458 + EditFsw), CByte(iFswAction))         'Set Footswitch to perform Patch Action
-                SetData((494 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
+                SetData((dFswIndex1 + EditFsw), CByte(iFswAction))         'Set Footswitch to perform Patch Action
+                SetData((dFswIndex2 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
 
             End If '(iFswPrimaryLogic Or iFswSecondaryAction) <> 0 Then
 
@@ -125,9 +125,9 @@ Partial Public Class frmMain
         'The patch function for the button maintains its menu tag.
         'Set this button to send its tag + 1
 
-        SetData((494 + EditFsw), CByte(CInt(sender.Tag) + 1 Or 128))               'Set Footswitch to perform Patch Action
+        SetData((dFswIndex2 + EditFsw), CByte(CInt(sender.Tag) + 1 Or 128))               'Set Footswitch to perform Patch Action
         'Clear toggle flags from patch
-        SetData((458 + EditFsw), CByte(Data(458 + EditFsw) And 63))
+        SetData((dFswIndex1 + EditFsw), CByte(Data(dFswIndex1 + EditFsw) And 63))
 
         'Display Footswitches
         DisplayFsw()
@@ -153,12 +153,12 @@ Partial Public Class frmMain
             If j <> (EditFsw Mod FSW_PER_PAGE) Then
 
                 'Process Bank/Patch assignments
-                iBankPatch = Data(494 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE))
-                If GetFswActionType(Data(458 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) = FswActionType.Patch And (iBankPatch And 64) <> 0 Then
+                iBankPatch = Data(dFswIndex2 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE))
+                If GetFswActionType(Data(dFswIndex1 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) = FswActionType.Patch And (iBankPatch And 64) <> 0 Then
                     ' Example: secondary &H63 gives bank 3, and primary 5 gives patch index 4, so
                     ' slot 34 is marked.
                     iBankPatch = CByte(iBankPatch And 15)
-                    i = CByte((Data(458 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) - 1)
+                    i = CByte((Data(dFswIndex1 + j + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) - 1)
                     BankPatchInUse((iBankPatch * 10) + i) = True
                 End If
 
@@ -166,11 +166,11 @@ Partial Public Class frmMain
 
         Next j
 
-        If GetFswActionType(Data(458 + EditFsw) And 63) = FswActionType.Patch And (Data(494 + EditFsw) And 64) <> 0 Then
+        If GetFswActionType(Data(dFswIndex1 + EditFsw) And 63) = FswActionType.Patch And (Data(dFswIndex2 + EditFsw) And 64) <> 0 Then
             ' Same mapping for the current switch: primary 5 with secondary &H63 preselects 4 + 3
             ' * 10 = 34.
-            BankPatchSelection = CByte(((Data(458 + EditFsw) And 63) - 1) + ((Data(494 + EditFsw) And 63 And 15) * 10))
-            BankPatchSetBank = (Data(458 + EditFsw) And 192) = 192
+            BankPatchSelection = CByte(((Data(dFswIndex1 + EditFsw) And 63) - 1) + ((Data(dFswIndex2 + EditFsw) And 63 And 15) * 10))
+            BankPatchSetBank = (Data(dFswIndex1 + EditFsw) And 192) = 192
         Else
             ' 255 lies outside 0..159 and means there is no current pair to preselect.
             BankPatchSelection = 255
@@ -186,10 +186,10 @@ Partial Public Class frmMain
         If BankPatchSelected = True Then
 
             'Set Footswitch to perform Patch Action
-            SetData((458 + EditFsw), CByte((BankPatchSelection Mod 10) + 1 Or IIf(BankPatchSetBank = True, 192, 0)))
-            SetData((494 + EditFsw), CByte((BankPatchSelection \ 10) Or 32 Or 64))
+            SetData((dFswIndex1 + EditFsw), CByte((BankPatchSelection Mod 10) + 1 Or IIf(BankPatchSetBank = True, 192, 0)))
+            SetData((dFswIndex2 + EditFsw), CByte((BankPatchSelection \ 10) Or 32 Or 64))
 
-            If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
+            If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
 
             'Display Footswitches
             DisplayFsw()
@@ -204,13 +204,13 @@ Partial Public Class frmMain
         Dim iFswControlLowValue As Integer
 
         'Determine selection
-        SetData((494 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
+        SetData((dFswIndex2 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
 
         ' Only the low 6 bits of the primary survive, so any earlier 128/192 flag is replaced by
         ' 64.
-        iFswControlLowValue = Data(458 + EditFsw) And 63
+        iFswControlLowValue = Data(dFswIndex1 + EditFsw) And 63
 
-        SetData((458 + EditFsw), CByte(iFswControlLowValue Or 64))   'Set FSW to perform OR Hold Bank/Preset
+        SetData((dFswIndex1 + EditFsw), CByte(iFswControlLowValue Or 64))   'Set FSW to perform OR Hold Bank/Preset
 
         'Display Footswitches
         DisplayFsw()
@@ -222,13 +222,13 @@ Partial Public Class frmMain
         Dim iFswControlLowValue As Integer
 
         'Determine selection
-        SetData((494 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
+        SetData((dFswIndex2 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
 
         ' Only the low 6 bits of the primary survive, so any earlier 64/192 flag is replaced by
         ' 128.
-        iFswControlLowValue = Data(458 + EditFsw) And 63
+        iFswControlLowValue = Data(dFswIndex1 + EditFsw) And 63
 
-        SetData((458 + EditFsw), CByte(iFswControlLowValue Or 128))   'Set FSW to perform AND Hold Page
+        SetData((dFswIndex1 + EditFsw), CByte(iFswControlLowValue Or 128))   'Set FSW to perform AND Hold Page
 
         'Display Footswitches
         DisplayFsw()
@@ -242,13 +242,13 @@ Partial Public Class frmMain
         ' Tags are tested in order. "T" and a bare "R" must be caught before the generic "R"
         ' prefix test below.
         If sender.Tag = "T" Then
-            SetData((458 + EditFsw), 26)
-            SetData((494 + EditFsw), 0)
+            SetData((dFswIndex1 + EditFsw), 26)
+            SetData((dFswIndex2 + EditFsw), 0)
         ElseIf sender.Tag = "R" Then
             ' The dialog is preloaded with the current relay set only when the switch already
             ' holds Set Relays (27).
-            If (Data(458 + EditFsw) And 63) = 27 Then
-                FswSetRelays = Data(494 + EditFsw)
+            If (Data(dFswIndex1 + EditFsw) And 63) = 27 Then
+                FswSetRelays = Data(dFswIndex2 + EditFsw)
             Else
                 FswSetRelays = 0
             End If
@@ -259,10 +259,10 @@ Partial Public Class frmMain
                 'Check to see if there are already Set Relays on this page
                 For i As Integer = 0 To (FSW_PER_PAGE - 1) Step 1
                     If i <> (EditFsw Mod FSW_PER_PAGE) Then
-                        If (Data(458 + i + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) = 27 Then
+                        If (Data(dFswIndex1 + i + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) And 63) = 27 Then
                             ' Two Set Relays switches with an identical relay byte on one page are
                             ' refused.
-                            If Data(494 + i + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) = FswSetRelays Then
+                            If Data(dFswIndex2 + i + (tabFswPage.SelectedIndex * FSW_PER_PAGE)) = FswSetRelays Then
                                 bExists = True
                                 Exit For
                             End If
@@ -272,24 +272,24 @@ Partial Public Class frmMain
                 If bExists Then
                     MessageBox.Show("There is already a [Set Relays] footswitch on this page with the same settings.", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    SetData((458 + EditFsw), 27)
-                    SetData((494 + EditFsw), FswSetRelays)
+                    SetData((dFswIndex1 + EditFsw), 27)
+                    SetData((dFswIndex2 + EditFsw), FswSetRelays)
                 End If
             End If
         ElseIf sender.Tag.substring(0, 1) = "R" Then
             ' "R1".."R4" map to 28..31.
-            SetData((458 + EditFsw), CByte(CInt(sender.Tag.Substring(1, 1)) + 27))
-            SetData((494 + EditFsw), 0)
+            SetData((dFswIndex1 + EditFsw), CByte(CInt(sender.Tag.Substring(1, 1)) + 27))
+            SetData((dFswIndex2 + EditFsw), 0)
         Else
             ' Effects "1".."9" map to 16..24.
-            SetData((458 + EditFsw), CByte(CInt(sender.Tag) + 15))
-            SetData((494 + EditFsw), 0)
+            SetData((dFswIndex1 + EditFsw), CByte(CInt(sender.Tag) + 15))
+            SetData((dFswIndex2 + EditFsw), 0)
         End If
 
         ' Tested after the writes. When the relay choice was refused or cancelled, the switch's
         ' earlier assignment decides whether the LED is reset.
-        If (Data(458 + EditFsw) And 63) <> 27 Then
-            If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
+        If (Data(dFswIndex1 + EditFsw) And 63) <> 27 Then
+            If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
         End If
 
         'Clear Bank/Patch assignments
@@ -318,15 +318,15 @@ Partial Public Class frmMain
             Case "U1"
                 ' Up/down 1 use 62/61. Up/down 2 are the same codes with bit 64 (126/125). The
                 ' secondary byte is left as it was.
-                SetData((458 + EditFsw), 62)
+                SetData((dFswIndex1 + EditFsw), 62)
             Case "D1"
-                SetData((458 + EditFsw), 61)
+                SetData((dFswIndex1 + EditFsw), 61)
             Case "U2"
-                SetData((458 + EditFsw), 126)
+                SetData((dFswIndex1 + EditFsw), 126)
             Case "D2"
-                SetData((458 + EditFsw), 125)
+                SetData((dFswIndex1 + EditFsw), 125)
         End Select 'sender.Tag
-        If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
+        If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
         DisplayFsw()
     End Sub
 
@@ -346,16 +346,16 @@ Partial Public Class frmMain
         'Determine selection
         iFswBankControl = GetControlAction(CStr(sender.Tag))
 
-        iFswControlType = Data(458 + EditFsw) And 63
-        iFswControlLowValue = Data(494 + EditFsw) And 63
+        iFswControlType = Data(dFswIndex1 + EditFsw) And 63
+        iFswControlLowValue = Data(dFswIndex2 + EditFsw) And 63
 
-        iFswPrimaryLogic = Data(458 + EditFsw) And 192
-        iFswSecondaryAction = Data(494 + EditFsw) And 192
+        iFswPrimaryLogic = Data(dFswIndex1 + EditFsw) And 192
+        iFswSecondaryAction = Data(dFswIndex2 + EditFsw) And 192
 
         'Check if toggle allowed
-        If (Data(90) And 1) = 0 Then
-            SetData((458 + EditFsw), CByte(iFswBankControl))          'Set Footswitch to perform Bank/Preset Action
-            SetData((494 + EditFsw), 0)                               'Clear second part of assignment (Needed?)
+        If (Data(cMfcFlags) And 1) = 0 Then
+            SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl))          'Set Footswitch to perform Bank/Preset Action
+            SetData((dFswIndex2 + EditFsw), 0)                               'Clear second part of assignment (Needed?)
             'Ignore rest of code
 
         Else 'If toggle allowed...
@@ -366,37 +366,37 @@ Partial Public Class frmMain
             If (iFswPrimaryLogic Or iFswSecondaryAction) <> 0 Then
 
                 If iFswBankControl = iFswControlLowValue Then
-                    SetData((458 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
-                    SetData((494 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
+                    SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
+                    SetData((dFswIndex2 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
 
                 ElseIf (iFswSecondaryAction And 64) <> 0 Then
-                    SetData((458 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
-                    SetData((494 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
+                    SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
+                    SetData((dFswIndex2 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
 
                 Else
 
                     ' Bank codes keep all primary flags, but the secondary is rewritten with only
                     ' its low 6 bits.
                     If iFswBankControl < 53 Then                                                            'Bank actions
-                        SetData((458 + EditFsw), CByte(iFswBankControl Or iFswPrimaryLogic))        'Set Footswitch to perform Bank/Preset Action and allow toggle
-                        SetData((494 + EditFsw), CByte(iFswControlLowValue))                        'Set Footswitch to perform Bank/Preset Action
+                        SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl Or iFswPrimaryLogic))        'Set Footswitch to perform Bank/Preset Action and allow toggle
+                        SetData((dFswIndex2 + EditFsw), CByte(iFswControlLowValue))                        'Set Footswitch to perform Bank/Preset Action
 
                     ElseIf iFswBankControl <= 60 Then                                                       'Page actions
                         ' Page codes keep the primary flags only when they are exactly 64.
                         ' Otherwise the bare code is stored.
                         If iFswPrimaryLogic = 64 Then
-                            SetData((458 + EditFsw), CByte(iFswBankControl Or iFswPrimaryLogic))    'Set Footswitch to perform Bank/Preset Action and allow toggle
+                            SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl Or iFswPrimaryLogic))    'Set Footswitch to perform Bank/Preset Action and allow toggle
                         Else
-                            SetData((458 + EditFsw), CByte(iFswBankControl))                        'Set Footswitch to perform Bank/Preset Action
+                            SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl))                        'Set Footswitch to perform Bank/Preset Action
                         End If
-                        SetData((494 + EditFsw), CByte(iFswControlLowValue))                        'Set Footswitch to perform Bank/Preset Action
+                        SetData((dFswIndex2 + EditFsw), CByte(iFswControlLowValue))                        'Set Footswitch to perform Bank/Preset Action
                     End If
 
                 End If
 
             Else 'Toggle not previously assigned
-                SetData((458 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
-                SetData((494 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
+                SetData((dFswIndex1 + EditFsw), CByte(iFswBankControl))    'Set Footswitch to perform Bank/Preset Action
+                SetData((dFswIndex2 + EditFsw), 0)                         'Clear second part of assignment (Needed?)
 
             End If
 
@@ -410,10 +410,10 @@ Partial Public Class frmMain
                 ' Another switch on this page whose flag is 64 and whose target is now this
                 ' switch's action loses its flag and secondary. Example: this switch becomes Bank
                 ' C (34), so a switch holding 64 Or x with secondary 34 becomes x, 0.
-                If (Data(458 + j) And 192) = 64 Then
-                    If (Data(458 + EditFsw) And 63) = (Data(494 + j) And 63) Then  'Clear other footswitch
-                        Data(458 + j) = Data(458 + j) And 63
-                        Data(494 + j) = 0
+                If (Data(dFswIndex1 + j) And 192) = 64 Then
+                    If (Data(dFswIndex1 + EditFsw) And 63) = (Data(dFswIndex2 + j) And 63) Then  'Clear other footswitch
+                        Data(dFswIndex1 + j) = Data(dFswIndex1 + j) And 63
+                        Data(dFswIndex2 + j) = 0
                     End If
                 End If
             End If
@@ -422,7 +422,7 @@ Partial Public Class frmMain
         ' Only direct bank picks (bank letters and code 50) reset the owned LED. Up/down and page
         ' actions do not.
         If iFswBankControl = 50 Or (iFswBankControl >= 32 And iFswBankControl <= 47) Then     ' Clear LED if Bank selected
-            If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
+            If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And (IsOnboardPedalFsw(EditFsw) = False) Then mnuFswPageLed_Click(mnuFswPageLedNone, e)
         End If
 
         'Clear Bank/Patch assignments
@@ -451,9 +451,9 @@ Partial Public Class frmMain
         Dim iFswControlType As Integer
         Dim iFswControlLowValue As Integer
 
-        iFswControlType = Data(458 + EditFsw) And 63
+        iFswControlType = Data(dFswIndex1 + EditFsw) And 63
         ' Holds the primary flag bits despite its name.
-        iFswControlLowValue = Data(458 + EditFsw) And 192
+        iFswControlLowValue = Data(dFswIndex1 + EditFsw) And 192
 
         'Since the Patch function for the button doesn't allow custom patch numbers
         'Determine selection
@@ -463,8 +463,8 @@ Partial Public Class frmMain
                 ' Only primary codes below 53 (patch, effect, relay and bank actions) get the Also
                 ' flag. Otherwise the bytes are unchanged and only the display refreshes.
                 If iFswControlType < 53 Then
-                    SetData((458 + EditFsw), CByte(iFswControlType Or 192))   'Set Footswitch to perform Also Bank/Preset
-                    SetData((494 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
+                    SetData((dFswIndex1 + EditFsw), CByte(iFswControlType Or 192))   'Set Footswitch to perform Also Bank/Preset
+                    SetData((dFswIndex2 + EditFsw), CByte(GetControlAction(CStr(sender.Tag))))
                 End If
         End Select
 
@@ -476,8 +476,8 @@ Partial Public Class frmMain
 
     Private Sub mnuFswNone_Click(sender As System.Object, e As System.EventArgs) Handles mnuFswNone.Click
 
-        SetData((458 + EditFsw), 0)                 'Set Footswitch to perform no action
-        SetData((494 + EditFsw), 0)                 'Clear second part of assignment (Needed?)
+        SetData((dFswIndex1 + EditFsw), 0)                 'Set Footswitch to perform no action
+        SetData((dFswIndex2 + EditFsw), 0)                 'Clear second part of assignment (Needed?)
 
         'Clear Bank/Patch assignments
         BankPatchFsw(EditFsw, 0) = 0
@@ -502,8 +502,8 @@ Partial Public Class frmMain
     Private Sub mnuFswNone2_Click(sender As System.Object, e As System.EventArgs) Handles mnuFsw2ndPatchNone.Click, mnuFswOrHoldNone.Click, mnuFswAndHoldNone.Click, mnuFswAlsoNone.Click
 
         ' Keeps the primary action code, dropping its flags and the whole secondary byte.
-        SetData((458 + EditFsw), CByte(Data(458 + EditFsw) And 63))         'Preserve primary function and allow preset disable
-        SetData((494 + EditFsw), 0)                  'Remove secondary function
+        SetData((dFswIndex1 + EditFsw), CByte(Data(dFswIndex1 + EditFsw) And 63))         'Preserve primary function and allow preset disable
+        SetData((dFswIndex2 + EditFsw), 0)                  'Remove secondary function
 
         DisplayFsw()
 
@@ -583,7 +583,7 @@ Partial Public Class frmMain
 
         ' LED byte: high nibble = owning switch on the page (&HF for the onboard pedal), bit 8 =
         ' flashing, bits 1/2/4 = red/green/blue.
-        bLedFlash = CByte(Data(530 + tabFswPage.SelectedIndex) And 8)
+        bLedFlash = CByte(Data(dPageLeds + tabFswPage.SelectedIndex) And 8)
         bLedPage = bLedFlash
         ' Example: third switch on the page (index 2) becomes &H20, so Red writes &H21.
         bLedFsw = CByte((EditFsw Mod FSW_PER_PAGE) << 4)
@@ -592,7 +592,7 @@ Partial Public Class frmMain
 
         ' The flash bit carries over only when this switch already owns the LED. Taking the LED
         ' from another switch starts it steady.
-        If (Data(530 + tabFswPage.SelectedIndex) >> 4) <> (bLedFsw >> 4) Then bLedPage = 0
+        If (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) <> (bLedFsw >> 4) Then bLedPage = 0
 
         ' Matched on the menu caption, not the Tag. Internal calls pass mnuFswPageLedNone and rely
         ' on its text being exactly "None".
@@ -600,25 +600,25 @@ Partial Public Class frmMain
             Case "None"             'None
                 ' Writing 0 also sets the owner nibble to 0, so owner checks elsewhere then match
                 ' the first switch on the page. Resetting again just writes 0 once more.
-                SetData((530 + tabFswPage.SelectedIndex), 0)
+                SetData((dPageLeds + tabFswPage.SelectedIndex), 0)
             Case "Red"              'Red
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or bLedPage))
             Case "Green"            'Green
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 2 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 2 Or bLedPage))
             Case "Yellow"           'Yellow
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 2 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 2 Or bLedPage))
             Case "Blue"             'Blue
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 4 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 4 Or bLedPage))
             Case "Cyan"             'Cyan
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 2 Or 4 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 2 Or 4 Or bLedPage))
             Case "Magenta"          'Magenta
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 4 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 4 Or bLedPage))
             Case "White"            'White
-                SetData((530 + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 2 Or 4 Or bLedPage))
+                SetData((dPageLeds + tabFswPage.SelectedIndex), CByte(bLedFsw Or 1 Or 2 Or 4 Or bLedPage))
             Case "Flashing"         'Flashing
                 ' Not 8 is &HF7 and Not 0 is &HFF, so under mask 8 the flash bit passed is the
                 ' inverse of the current one. The owner nibble and colour are not rewritten.
-                SetDataMask((530 + tabFswPage.SelectedIndex), 8, CByte(Not bLedFlash))
+                SetDataMask((dPageLeds + tabFswPage.SelectedIndex), 8, CByte(Not bLedFlash))
         End Select 'sender.text
 
         DisplayFsw()
@@ -663,8 +663,8 @@ Partial Public Class frmMain
 
         ' Writes both bytes straight into Data. The BankPatchFsw, SendMidiFsw, SetRelayFsw and
         ' UpDownFsw entries are left as they are.
-        Data(458 + i) = 0
-        Data(494 + i) = 0
+        Data(dFswIndex1 + i) = 0
+        Data(dFswIndex2 + i) = 0
 
     End Sub
 

@@ -226,14 +226,14 @@ Partial Public Class frmMain
 
         ' In the EditFsw actions, determine which patch, effect, etc.
         ' Disable the menu selections which the edited fsw's can override
-        act = Data(458 + fsw) And &H3F
+        act = Data(dFswIndex1 + fsw) And &H3F
         ' Each switch has one byte in the primary table from 458 and one in the secondary table
         ' from 494. The low 6 bits are an action code from 0 to 63, and the top 2 bits are a
         ' modifier of 0, 64, 128 or 192. The tables are 36 bytes apart, so fsw must stay below 36
         ' or the read lands in the next table.
-        patchbank = Data(458 + fsw) And &HC0
-        act2 = Data(494 + fsw) And &H3F
-        patchbank2 = Data(494 + fsw) And &HC0
+        patchbank = Data(dFswIndex1 + fsw) And &HC0
+        act2 = Data(dFswIndex2 + fsw) And &H3F
+        patchbank2 = Data(dFswIndex2 + fsw) And &HC0
 
 
         Select Case GetFswActionType(act)
@@ -245,7 +245,7 @@ Partial Public Class frmMain
                 If fsw <> EditFsw Then DisablePatch1(act - 1)
                 DisablePatch2(act - 1)
 
-                If (Data(90) And 1) <> 0 And fsw <> EditFsw Then  '  If MIDI enabled
+                If (Data(cMfcFlags) And 1) <> 0 And fsw <> EditFsw Then  '  If MIDI enabled
                     ' A secondary modifier of 128 marks act2 as a second patch, so that patch is
                     ' greyed in both lists too. This applies only to other switches and only with
                     ' MIDI enabled.
@@ -564,14 +564,14 @@ Partial Public Class frmMain
 
         ' Bit 0 of byte 90 is the MIDI enable. With it clear, secondary and hold actions, step
         ' labels and MIDI labels are not drawn.
-        chkMIDI = (Data(90) And 1) <> 0
+        chkMIDI = (Data(cMfcFlags) And 1) <> 0
         ' First, try to identify the fsw we are editing in the menu:
         fsw = GetFswIndex(but.Text)
 
-        act = Data(458 + fsw) And &H3F
-        patchbank = Data(458 + fsw) And &HC0
-        act2 = Data(494 + fsw) And &H3F
-        patchbank2 = Data(494 + fsw) And &HC0
+        act = Data(dFswIndex1 + fsw) And &H3F
+        patchbank = Data(dFswIndex1 + fsw) And &HC0
+        act2 = Data(dFswIndex2 + fsw) And &H3F
+        patchbank2 = Data(dFswIndex2 + fsw) And &HC0
 
         ' The same button and labels are reused for every page, so the second label and the LED
         ' image are cleared before redrawing.
@@ -663,7 +663,7 @@ Partial Public Class frmMain
                 ElseIf act = 27 Then
                     ' For code 27 the whole secondary byte, modifier bits included, is passed to
                     ' RelayString.
-                    lab1.Text = "Relays " & (RelayString((Data(494 + fsw))))
+                    lab1.Text = "Relays " & (RelayString((Data(dFswIndex2 + fsw))))
                 ElseIf act >= 28 Then
                     ' act And 3 maps codes 28 to 31 onto Relay 1 to 4.
                     lab1.Text = "Relay " & ((act And 3) + 1).ToString
@@ -755,14 +755,14 @@ Partial Public Class frmMain
 
 
         ' add LED to button, page tab, indicator of the displayed page.
-        If (Data(530 + tabFswPage.SelectedIndex) And 7) <> 0 Then
+        If (Data(dPageLeds + tabFswPage.SelectedIndex) And 7) <> 0 Then
             ' Byte 530 + page describes the page LED. The low 3 bits are the LED image number plus
             ' one, with 0 meaning none, and the high nibble is the switch position on the page,
             ' with 15 meaning the pedal. Example: &H23 puts image 2 on button "3".
-            If but.Text = "Pedal" And (Data(530 + tabFswPage.SelectedIndex) >> 4) = 15 Then
-                but.Image = imgLED.Images(((Data(530 + tabFswPage.SelectedIndex) And 7) - 1))
-            ElseIf (Data(530 + tabFswPage.SelectedIndex) >> 4) = (fsw Mod FSW_PER_PAGE) Then
-                but.Image = imgLED.Images(((Data(530 + tabFswPage.SelectedIndex) And 7) - 1))
+            If but.Text = "Pedal" And (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = 15 Then
+                but.Image = imgLED.Images(((Data(dPageLeds + tabFswPage.SelectedIndex) And 7) - 1))
+            ElseIf (Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (fsw Mod FSW_PER_PAGE) Then
+                but.Image = imgLED.Images(((Data(dPageLeds + tabFswPage.SelectedIndex) And 7) - 1))
             End If
         End If
 

@@ -3,7 +3,7 @@ Partial Public Class frmMain
     Implements IMessageFilter
 
     Private Sub butLibEdit_Click(sender As Object, e As EventArgs) Handles butLibEdit.Click
-        Dim ind As Integer = Data(455)
+        Dim ind As Integer = Data(dLibCount)
         Dim i As Integer
         Dim n As Integer
 
@@ -103,17 +103,17 @@ Partial Public Class frmMain
 
             ' Data(455) is the book count. It drops first so the shift loops end at the new last
             ' book.
-            Data(455) -= 1
+            Data(dLibCount) -= 1
             ' TmpLib arrays are indexed by 0-based position, while DescLib is indexed by book
             ' number (position + 1), hence the different ranges. Only the header's length of bytes
             ' is copied for each book.
-            For i = ind To Data(455) - 1
+            For i = ind To Data(dLibCount) - 1
                 TmpLibHeader(i) = TmpLibHeader(i + 1)
                 For j = 0 To TmpLibHeader(i) - 1
                     TmpLibData(i, j) = TmpLibData(i + 1, j)
                 Next j
             Next
-            For i = ind + 1 To Data(455)
+            For i = ind + 1 To Data(dLibCount)
                 DescLib(i) = DescLib(i + 1)
             Next
 
@@ -155,13 +155,13 @@ Partial Public Class frmMain
         End If
         ' Instant recall
         For i = 0 To 24
-            If Data(872 + i * 2) = 129 Then
-                If Data(872 + i * 2 + 1) = ind Then
+            If Data(eOvrPatch + i * 2) = 129 Then
+                If Data(eOvrPatch + i * 2 + 1) = ind Then
                     ' Instant recall library book deleted
                     n += 1
-                    If bDelete Then Data(872 + i * 2) = 255
-                ElseIf Data(872 + i * 2 + 1) > ind And bDelete Then
-                    Data(872 + i * 2 + 1) -= 1
+                    If bDelete Then Data(eOvrPatch + i * 2) = 255
+                ElseIf Data(eOvrPatch + i * 2 + 1) > ind And bDelete Then
+                    Data(eOvrPatch + i * 2 + 1) -= 1
                 End If
             End If
         Next i
@@ -171,15 +171,15 @@ Partial Public Class frmMain
             ' as 4 and every write masks with 127 and 128.
             For i = 0 To 159
                 If GetPatchType(i) = 129 Then
-                    If (Data(130 + i) And 127) = ind - 1 Then
+                    If (Data(dProgram + i) And 127) = ind - 1 Then
                         ' Effect library book deleted
                         n += 1
                         bWasPatchDelete = True
                         ' Only bit 7 survives, so the book field becomes 0.
-                        If bDelete Then Data(130 + i) = Data(130 + i) And 128
-                    ElseIf (Data(130 + i) And 127) > ind - 1 And bDelete Then
-                        If Data(130 + i) > 0 Then
-                            Data(130 + i) = (Data(130 + i) And 128) Or (127 And Data(130 + i) - 1)
+                        If bDelete Then Data(dProgram + i) = Data(dProgram + i) And 128
+                    ElseIf (Data(dProgram + i) And 127) > ind - 1 And bDelete Then
+                        If Data(dProgram + i) > 0 Then
+                            Data(dProgram + i) = (Data(dProgram + i) And 128) Or (127 And Data(dProgram + i) - 1)
                         End If
                     End If
                 End If
@@ -217,20 +217,20 @@ Partial Public Class frmMain
         ' The second block of 15 records at 922 uses the same two-entry layout.
         For i = 0 To 14
             For j = 0 To 3 Step 3
-                If Data(922 + i * 7 + j) = 129 Then
-                    If Data(922 + i * 7 + j + 1) = ind Then
+                If Data(eOvrFX + i * 7 + j) = 129 Then
+                    If Data(eOvrFX + i * 7 + j + 1) = ind Then
                         ' Footswitch library book deleted
                         n += 1
-                        If bDelete Then Data(922 + i * 7 + j + 1) = 255
-                    ElseIf Data(922 + i * 7 + j + 1) > ind And bDelete Then
-                        Data(922 + i * 7 + j + 1) -= 1
+                        If bDelete Then Data(eOvrFX + i * 7 + j + 1) = 255
+                    ElseIf Data(eOvrFX + i * 7 + j + 1) > ind And bDelete Then
+                        Data(eOvrFX + i * 7 + j + 1) -= 1
                     End If
-                    If Data(922 + i * 7 + j + 2) = ind Then
+                    If Data(eOvrFX + i * 7 + j + 2) = ind Then
                         ' Footswitch library book deleted
                         n += 1
-                        If bDelete Then Data(922 + i * 7 + j + 2) = 255
-                    ElseIf Data(922 + i * 7 + j + 2) > ind And bDelete Then
-                        Data(922 + i * 7 + j + 2) -= 1
+                        If bDelete Then Data(eOvrFX + i * 7 + j + 2) = 255
+                    ElseIf Data(eOvrFX + i * 7 + j + 2) > ind And bDelete Then
+                        Data(eOvrFX + i * 7 + j + 2) -= 1
                     End If
                 End If
             Next j
@@ -239,15 +239,15 @@ Partial Public Class frmMain
         For i = 0 To 1
             ' Each pedal has a 4-byte block, a type byte then three book numbers. Removed
             ' references become 0 here rather than 255.
-            If Data(535 + i * 4) = 129 Then
+            If Data(dUpDown1Cc + i * 4) = 129 Then
                 ' Library macro used
                 For j = 0 To 2
-                    If Data(536 + i * 4 + j) = ind Then
+                    If Data(dUpDown1LimitDown + i * 4 + j) = ind Then
                         ' Delete library macro usage
                         n += 1
-                        If bDelete Then Data(536 + i * 4 + j) = 0
-                    ElseIf Data(536 + i * 4 + j) > ind And bDelete Then
-                        Data(536 + i * 4 + j) -= 1
+                        If bDelete Then Data(dUpDown1LimitDown + i * 4 + j) = 0
+                    ElseIf Data(dUpDown1LimitDown + i * 4 + j) > ind And bDelete Then
+                        Data(dUpDown1LimitDown + i * 4 + j) -= 1
                     End If
                 Next j
             End If
@@ -259,7 +259,7 @@ Partial Public Class frmMain
         n = 0
         ' The book being deleted is skipped. In the others, every byte after a 253 is read as a
         ' book number.
-        For i = 1 To Data(455)
+        For i = 1 To Data(dLibCount)
             If i <> ind Then
                 For j = 0 To TmpLibHeader(i - 1) - 1
                     If TmpLibData(i - 1, j) = 253 Then
@@ -286,11 +286,11 @@ Partial Public Class frmMain
         For i = 0 To FSW_PER_PAGE * PAGE_COUNT - 1
             ' A slot whose low 6 bits are all set holds its book number at 494 + i. A matching
             ' slot has both bytes cleared.
-            If (Data(458 + i) And 63) = 63 And Data(494 + i) = ind Then
+            If (Data(dFswIndex1 + i) And 63) = 63 And Data(dFswIndex2 + i) = ind Then
                 n += 1
                 If bDelete Then
-                    Data(458 + i) = 0
-                    Data(494 + i) = 0
+                    Data(dFswIndex1 + i) = 0
+                    Data(dFswIndex2 + i) = 0
                 End If
             End If
         Next i
@@ -318,10 +318,10 @@ Partial Public Class frmMain
             ' Bit 7 of an effect byte is kept.
             For i = 0 To 159
                 If GetPatchType(i) = 129 Then
-                    If (Data(130 + i) And 127) = ind1 - 1 Then
-                        Data(130 + i) = (Data(130 + i) And 128) Or (127 And (ind2 - 1))
-                    ElseIf (Data(130 + i) And 127) = ind2 - 1 Then
-                        Data(130 + i) = (Data(130 + i) And 128) Or (127 And (ind1 - 1))
+                    If (Data(dProgram + i) And 127) = ind1 - 1 Then
+                        Data(dProgram + i) = (Data(dProgram + i) And 128) Or (127 And (ind2 - 1))
+                    ElseIf (Data(dProgram + i) And 127) = ind2 - 1 Then
+                        Data(dProgram + i) = (Data(dProgram + i) And 128) Or (127 And (ind1 - 1))
                     End If
                 End If
             Next i
@@ -336,11 +336,11 @@ Partial Public Class frmMain
         End If
         ' Instant recall
         For i = 0 To 24
-            If Data(872 + i * 2) = 129 Then
-                If Data(872 + i * 2 + 1) = ind1 Then
-                    Data(872 + i * 2 + 1) = ind2
-                ElseIf Data(872 + i * 2 + 1) = ind2 Then
-                    Data(872 + i * 2 + 1) = ind1
+            If Data(eOvrPatch + i * 2) = 129 Then
+                If Data(eOvrPatch + i * 2 + 1) = ind1 Then
+                    Data(eOvrPatch + i * 2 + 1) = ind2
+                ElseIf Data(eOvrPatch + i * 2 + 1) = ind2 Then
+                    Data(eOvrPatch + i * 2 + 1) = ind1
                 End If
             End If
         Next i
@@ -363,29 +363,29 @@ Partial Public Class frmMain
         Next i
         For i = 0 To 14
             For j = 0 To 3 Step 3
-                If Data(922 + i * 7 + j) = 129 Then
-                    If Data(922 + i * 7 + j + 1) = ind1 Then
-                        Data(922 + i * 7 + j + 1) = ind2
-                    ElseIf Data(922 + i * 7 + j + 1) = ind2 Then
-                        Data(922 + i * 7 + j + 1) = ind1
+                If Data(eOvrFX + i * 7 + j) = 129 Then
+                    If Data(eOvrFX + i * 7 + j + 1) = ind1 Then
+                        Data(eOvrFX + i * 7 + j + 1) = ind2
+                    ElseIf Data(eOvrFX + i * 7 + j + 1) = ind2 Then
+                        Data(eOvrFX + i * 7 + j + 1) = ind1
                     End If
-                    If Data(922 + i * 7 + j + 2) = ind1 Then
-                        Data(922 + i * 7 + j + 2) = ind2
-                    ElseIf Data(922 + i * 7 + j + 2) = ind2 Then
-                        Data(922 + i * 7 + j + 2) = ind1
+                    If Data(eOvrFX + i * 7 + j + 2) = ind1 Then
+                        Data(eOvrFX + i * 7 + j + 2) = ind2
+                    ElseIf Data(eOvrFX + i * 7 + j + 2) = ind2 Then
+                        Data(eOvrFX + i * 7 + j + 2) = ind1
                     End If
                 End If
             Next j
         Next i
         ' Expression
         For i = 0 To 1
-            If Data(535 + i * 4) = 129 Then
+            If Data(dUpDown1Cc + i * 4) = 129 Then
                 ' Library macro used
                 For j = 0 To 2
-                    If Data(536 + i * 4 + j) = ind1 Then
-                        Data(536 + i * 4 + j) = ind2
-                    ElseIf Data(536 + i * 4 + j) = ind2 Then
-                        Data(536 + i * 4 + j) = ind1
+                    If Data(dUpDown1LimitDown + i * 4 + j) = ind1 Then
+                        Data(dUpDown1LimitDown + i * 4 + j) = ind2
+                    ElseIf Data(dUpDown1LimitDown + i * 4 + j) = ind2 Then
+                        Data(dUpDown1LimitDown + i * 4 + j) = ind1
                     End If
                 Next j
             End If
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         Call ShowUpDownWarnings()
 
         ' Library macros
-        For i = 1 To Data(455)
+        For i = 1 To Data(dLibCount)
             For j = 0 To TmpLibHeader(i - 1) - 1
                 If TmpLibData(i - 1, j) = 253 Then
                     For k = j + 1 To TmpLibHeader(i - 1) - 1
@@ -409,11 +409,11 @@ Partial Public Class frmMain
 
         ' Instant recall
         For i = 0 To FSW_PER_PAGE * PAGE_COUNT - 1
-            If (Data(458 + i) And 63) = 63 Then
-                If Data(494 + i) = ind1 Then
-                    Data(494 + i) = ind2
-                ElseIf Data(494 + i) = ind2 Then
-                    Data(494 + i) = ind1
+            If (Data(dFswIndex1 + i) And 63) = 63 Then
+                If Data(dFswIndex2 + i) = ind1 Then
+                    Data(dFswIndex2 + i) = ind2
+                ElseIf Data(dFswIndex2 + i) = ind2 Then
+                    Data(dFswIndex2 + i) = ind1
                 End If
             End If
         Next i
@@ -437,14 +437,14 @@ Partial Public Class frmMain
         bSetData = False
         txtLibrary.Text = ""
         ' With no books the maximum stays at 0, so Value remains in range.
-        scrLibrary.Maximum = Data(455) - IIf(Data(455) > 0, 1, 0)
-        scrLibrary.Enabled = Data(455) > 1
-        labLibNow.Visible = Data(455) > 0
-        labDescLib.Visible = Data(455) > 0
-        butDisplay.Enabled = Data(455) > 0
+        scrLibrary.Maximum = Data(dLibCount) - IIf(Data(dLibCount) > 0, 1, 0)
+        scrLibrary.Enabled = Data(dLibCount) > 1
+        labLibNow.Visible = Data(dLibCount) > 0
+        labDescLib.Visible = Data(dLibCount) > 0
+        butDisplay.Enabled = Data(dLibCount) > 0
         labDescLib.Text = "Library Book"
-        If Data(455) > 0 Then
-            labLibNow.Text = "Book " & (scrLibrary.Value + 1).ToString & " of " & Data(455).ToString
+        If Data(dLibCount) > 0 Then
+            labLibNow.Text = "Book " & (scrLibrary.Value + 1).ToString & " of " & Data(dLibCount).ToString
             For i = 0 To TmpLibHeader(scrLibrary.Value) - 1
                 ' An &HF9 byte and the two after it stay on one line. bn runs 1, 2, 3 and is back
                 ' to 0 on the third byte after.
@@ -486,10 +486,10 @@ Partial Public Class frmMain
     ' Enable/disable library buttons
     Private Sub EnableLibraryButtons()
         butLibAdd.Enabled = GetFreeBytes(False) >= 2
-        butLibDelete.Enabled = Data(455) > 0
+        butLibDelete.Enabled = Data(dLibCount) > 0
         butLibMovePrev.Enabled = scrLibrary.Value > 0
-        butLibMoveNext.Enabled = scrLibrary.Value < Data(455) - 1
-        butLibEdit.Enabled = Data(455) > 0
+        butLibMoveNext.Enabled = scrLibrary.Value < Data(dLibCount) - 1
+        butLibEdit.Enabled = Data(dLibCount) > 0
     End Sub
 
     Private Sub chkStartupBook_CheckedChanged(sender As Object, e As EventArgs) Handles chkStartupBook.CheckedChanged

@@ -88,10 +88,10 @@ Partial Public Class frmMain
             ' Each page name takes five bytes from 547 + page * 5. They are filled with spaces
             ' (&H20) before the typed characters are copied over.
             For ind = 0 To 4
-                Data(547 + ind + tabFswPage.SelectedIndex * 5) = &H20
+                Data(ePageNames + ind + tabFswPage.SelectedIndex * 5) = &H20
             Next
             For ind = 0 To ttl - 1
-                Data(547 + ind + tabFswPage.SelectedIndex * 5) = Asc(sender.Text.Substring(ind, 1))
+                Data(ePageNames + ind + tabFswPage.SelectedIndex * 5) = Asc(sender.Text.Substring(ind, 1))
             Next
             SetDirtyState(True)
         End If
@@ -115,14 +115,14 @@ Partial Public Class frmMain
         Dim bAlreadyExists As Boolean = False
         ' A footswitch whose byte at 458 has all six low bits set is a Send MIDI switch. The top
         ' two bits of that byte and bit 7 of its byte at 567 carry the send type.
-        If (Data(458 + EditFsw) And &H3F) = &H3F Then
-            MidiMsgLibNum = Data(494 + EditFsw)
+        If (Data(dFswIndex1 + EditFsw) And &H3F) = &H3F Then
+            MidiMsgLibNum = Data(dFswIndex2 + EditFsw)
             If (Data(567 + EditFsw) And &H80) <> 0 Then
                 ' With bit 7 set, the top two bits give types 3 to 6. Without it, &H40 reads as 1,
                 ' &H80 as 0, and &H00 or &HC0 as 2.
-                MidiMsgSendType = 3 + ((Data(458 + EditFsw) And &HC0) >> 6)
+                MidiMsgSendType = 3 + ((Data(dFswIndex1 + EditFsw) And &HC0) >> 6)
             Else
-                Select Case Data(458 + EditFsw) And &HC0
+                Select Case Data(dFswIndex1 + EditFsw) And &HC0
                     Case &H40 : MidiMsgSendType = 1
                     Case &H80 : MidiMsgSendType = 0
                     Case Else : MidiMsgSendType = 2
@@ -142,8 +142,8 @@ Partial Public Class frmMain
             ' library book, and a match writes nothing.
             For ind = 0 To FSW_PER_PAGE - 1
                 If ind <> EditFsw Mod FSW_PER_PAGE Then
-                    If (Data(458 + ind + tabFswPage.SelectedIndex * FSW_PER_PAGE) And &H3F) = &H3F Then
-                        If Data(494 + ind + tabFswPage.SelectedIndex * FSW_PER_PAGE) = MidiMsgLibNum Then
+                    If (Data(dFswIndex1 + ind + tabFswPage.SelectedIndex * FSW_PER_PAGE) And &H3F) = &H3F Then
+                        If Data(dFswIndex2 + ind + tabFswPage.SelectedIndex * FSW_PER_PAGE) = MidiMsgLibNum Then
                             bAlreadyExists = True
                             Exit For
                         End If
@@ -154,17 +154,17 @@ Partial Public Class frmMain
                 MessageBox.Show("There is already a [Send MIDI] footswitch on this page for library book " + MidiMsgLibNum.ToString + " - please select a different book.", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
                 Select Case MidiMsgSendType
-                    Case 0 : SetData(458 + EditFsw, &HBF)
-                    Case 1 : SetData(458 + EditFsw, &H7F)
-                    Case 2 : SetData(458 + EditFsw, &H3F)
+                    Case 0 : SetData(dFswIndex1 + EditFsw, &HBF)
+                    Case 1 : SetData(dFswIndex1 + EditFsw, &H7F)
+                    Case 2 : SetData(dFswIndex1 + EditFsw, &H3F)
                     ' This is the inverse of the decode above. Type 5 writes &H3F Or (2 << 6) =
                     ' &HBF, and the next line sets bit 7 at 567 so it is not read back as type 0.
-                    Case Else : SetData(458 + EditFsw, &H3F Or (MidiMsgSendType - 3) << 6)
+                    Case Else : SetData(dFswIndex1 + EditFsw, &H3F Or (MidiMsgSendType - 3) << 6)
                 End Select
                 SetDataBit(&H80, MidiMsgSendType > 2, 567 + EditFsw)
-                SetData(494 + EditFsw, MidiMsgLibNum)
+                SetData(dFswIndex2 + EditFsw, MidiMsgLibNum)
                 'turn off page led if redefining footswitch from LED to another function
-                If ((Data(530 + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And Not IsOnboardPedalFsw(EditFsw) Then
+                If ((Data(dPageLeds + tabFswPage.SelectedIndex) >> 4) = (EditFsw Mod FSW_PER_PAGE)) And Not IsOnboardPedalFsw(EditFsw) Then
                     mnuFswPageLed_Click(mnuFswPageLedNone, e)
                 End If
                 DisplayFsw()
@@ -324,14 +324,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub spnUpDownStep_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles spnUpDownStep.ValueChanged
-        SetData(543 + scrUpDown.Value, sender.Value)
+        SetData(dUpDown1Step + scrUpDown.Value, sender.Value)
         ShowUpDownWarnings()
     End Sub
 
     Private Sub chkUpDownStartSend_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUpDownStartSend.CheckedChanged
         ' Bits 4 and 5 of byte 97 are the start-send flags and bits 6 and 7 the loop flags, so
         ' only steppers 0 and 1 keep them apart.
-        SetDataBit(1 << (4 + scrUpDown.Value), sender.Checked, 97)
+        SetDataBit(1 << (4 + scrUpDown.Value), sender.Checked, cPatchSettings)
     End Sub
 
     Private Sub scrUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles scrUpDown.ValueChanged
@@ -348,7 +348,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub chkUpDownLoop_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUpDownLoop.CheckedChanged
-        SetDataBit(1 << (6 + scrUpDown.Value), sender.Checked, 97)
+        SetDataBit(1 << (6 + scrUpDown.Value), sender.Checked, cPatchSettings)
     End Sub
 
     Private Sub optPedalController_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optPedalController.CheckedChanged

@@ -254,9 +254,9 @@ Partial Public Class frmMain
         chkEffectCCaOn.Text = CStr(IIf(chkEffectLibraryA.Checked, "On Book #", "On Value"))
         ' The book spinners appear only when bit 0 of byte 90 is set, even while Library is
         ' selected.
-        spnEffectLibOffA.Visible = chkEffectLibraryA.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOffA.Visible = chkEffectLibraryA.Checked And (Data(cMfcFlags) And 1) <> 0
         spnEffectLibOffA.Enabled = chkEffectCCaOff.Checked
-        spnEffectLibOnA.Visible = chkEffectLibraryA.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOnA.Visible = chkEffectLibraryA.Checked And (Data(cMfcFlags) And 1) <> 0
         spnEffectLibOnA.Enabled = chkEffectCCaOn.Checked
     End Sub
 
@@ -355,9 +355,9 @@ Partial Public Class frmMain
         spnEffectCCbOn.Visible = chkEffectCCbNum.Checked
         chkEffectCCbOff.Text = CStr(IIf(chkEffectLibraryB.Checked, "Off Book #", "Off Value"))
         chkEffectCCbOn.Text = CStr(IIf(chkEffectLibraryB.Checked, "On Book #", "On Value"))
-        spnEffectLibOffB.Visible = chkEffectLibraryB.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOffB.Visible = chkEffectLibraryB.Checked And (Data(cMfcFlags) And 1) <> 0
         spnEffectLibOffB.Enabled = chkEffectCCbOff.Checked
-        spnEffectLibOnB.Visible = chkEffectLibraryB.Checked And (Data(90) And 1) <> 0
+        spnEffectLibOnB.Visible = chkEffectLibraryB.Checked And (Data(cMfcFlags) And 1) <> 0
         spnEffectLibOnB.Enabled = chkEffectCCbOn.Checked
         grpEffectRelays.Visible = chkEffectCCbRelays.Checked
         lstAFX3Block.Enabled = chkAFX3Block.Checked
@@ -451,36 +451,36 @@ Partial Public Class frmMain
     Private Sub chkMfcFlags_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBankProgChange.CheckedChanged, chkBacktrackFx.CheckedChanged, chkBacktrackBank.CheckedChanged, chkToggleMomentary.CheckedChanged, chkAllowPcReset.CheckedChanged, chkAxeFxSceneName.CheckedChanged, chkBacktrackPedals.CheckedChanged
         ' Flags in Data(90); bit 0 is the mode bit. Allowing a PC reset is stored as the bit clear.
         If sender Is chkBankProgChange Then
-            SetDataBit(&H2, sender.Checked, 90)
+            SetDataBit(&H2, sender.Checked, cMfcFlags)
         ElseIf sender Is chkBacktrackFx Then
-            SetDataBit(&H4, sender.Checked, 90)
+            SetDataBit(&H4, sender.Checked, cMfcFlags)
         ElseIf sender Is chkBacktrackBank Then
-            SetDataBit(&H8, sender.Checked, 90)
+            SetDataBit(&H8, sender.Checked, cMfcFlags)
         ElseIf sender Is chkToggleMomentary Then
-            SetDataBit(&H10, sender.Checked, 90)
+            SetDataBit(&H10, sender.Checked, cMfcFlags)
         ElseIf sender Is chkAllowPcReset Then
-            SetDataBit(&H20, Not sender.Checked, 90)
+            SetDataBit(&H20, Not sender.Checked, cMfcFlags)
         ElseIf sender Is chkAxeFxSceneName Then
-            SetDataBit(&H40, sender.Checked, 90)
+            SetDataBit(&H40, sender.Checked, cMfcFlags)
             PatchAndSceneNames(sender)
         Else
-            SetDataBit(&H80, sender.Checked, 90)
+            SetDataBit(&H80, sender.Checked, cMfcFlags)
         End If
     End Sub
 
     Private Sub chkAxeFx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAxeFxTuner.CheckedChanged, chkAxeFxTempoBT.CheckedChanged, chkAxeFxTempoTap.CheckedChanged, chkAxeFxPatchName.CheckedChanged, chkAxeFxBlocks.CheckedChanged
         ' Axe-Fx flags in Data(456); the low 3 bits hold the model.
         If sender Is chkAxeFxTuner Then
-            SetDataBit(&H80, sender.Checked, 456)
+            SetDataBit(&H80, sender.Checked, dAxeFx)
         ElseIf sender Is chkAxeFxTempoBT Then
-            SetDataBit(&H40, sender.Checked, 456)
+            SetDataBit(&H40, sender.Checked, dAxeFx)
         ElseIf sender Is chkAxeFxTempoTap Then
-            SetDataBit(&H20, sender.Checked, 456)
+            SetDataBit(&H20, sender.Checked, dAxeFx)
         ElseIf sender Is chkAxeFxPatchName Then
-            SetDataBit(&H10, sender.Checked, 456)
+            SetDataBit(&H10, sender.Checked, dAxeFx)
             PatchAndSceneNames(sender)
         Else
-            SetDataBit(&H8, sender.Checked, 456)
+            SetDataBit(&H8, sender.Checked, dAxeFx)
         End If
     End Sub
 
@@ -527,9 +527,9 @@ Partial Public Class frmMain
         ' FX1-FX8 start states are the bits of Data(290 + patch); FX9's is bit 7 of its program.
         Dim n As Integer = CInt(Strings.Right(sender.Name, 1))
         If n = 9 Then
-            SetDataBit(&H80, sender.Checked, 130 + scrPatchNum.Value)
+            SetDataBit(&H80, sender.Checked, dProgram + scrPatchNum.Value)
         Else
-            SetDataBit(CByte(1 << (n - 1)), sender.Checked, 290 + scrPatchNum.Value)
+            SetDataBit(CByte(1 << (n - 1)), sender.Checked, dEffectsInit + scrPatchNum.Value)
         End If
     End Sub
 
@@ -546,7 +546,7 @@ Partial Public Class frmMain
             Case Else
                 intOffset = IIf(chkPatchBase1.Checked, 1, 0)
         End Select
-        SetDataMask(130 + scrPatchNum.Value, &H7F, CByte(sender.Value - intOffset))
+        SetDataMask(dProgram + scrPatchNum.Value, &H7F, CByte(sender.Value - intOffset))
     End Sub
 
     Private Sub chkPatchBase1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPatchBase1.CheckedChanged

@@ -229,7 +229,7 @@ Partial Public Class frmMain
         If bSetData Then
             ' Calibration pairs sit at 2042 plus twice the pedal index: min first, max next. Pedal
             ' 1 uses 2044 and 2045.
-            Data(2042 + scrPedal.Value * 2) = sender.Value
+            Data(ePedal0Min + scrPedal.Value * 2) = sender.Value
             SetDirtyState(True)
         End If
     End Sub

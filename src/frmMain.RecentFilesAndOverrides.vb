@@ -168,16 +168,16 @@ Partial Public Class frmMain
 
     Private Sub LibMaxWarning(libnum As Byte)
         'Warn the user if they try to set a book number too high, but only once per load/save
-        If Not OnceWarning.bLibMax And libnum > Data(455) And bSetData And (Data(90) And 1) <> 0 Then
+        If Not OnceWarning.bLibMax And libnum > Data(dLibCount) And bSetData And (Data(cMfcFlags) And 1) <> 0 Then
             OnceWarning.bLibMax = True
-            If Data(455) = 0 Then
+            If Data(dLibCount) = 0 Then
                 MessageBox.Show("There are currently no library books set up, so setting a book number will be ignored.", _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf Data(455) = 1 Then
+            ElseIf Data(dLibCount) = 1 Then
                 MessageBox.Show("There is currently only one library book set up, so setting a number higher than one will be ignored.", _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
-                MessageBox.Show("There are currently " & Data(455).ToString & " library books set up, so setting a higher number will be ignored.", _
+                MessageBox.Show("There are currently " & Data(dLibCount).ToString & " library books set up, so setting a higher number will be ignored.", _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
@@ -192,7 +192,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub butOvrAdd_Click(sender As Object, e As EventArgs) Handles butOvrAdd.Click
         Dim ind As Integer
-        If Data(454) = 250 Then
+        If Data(dOvrCount) = 250 Then
             MessageBox.Show("There is a maximum of " & 250.ToString & " overrides, cannot add more.", My.Application.Info.ProductName, _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -211,12 +211,12 @@ Partial Public Class frmMain
             'Shuffle down the list of overrides
             If scrOverride.Value = scrOverride.Maximum Then
                 'Must handle the append differently
-                ind = Data(454)
+                ind = Data(dOvrCount)
             Else
                 ' Moves entries Value+1 to count-1 up one slot to free slot ind. For example, with
                 ' 5 overrides and Value 1, ind is 2 and the loop copies 4 to 5, 3 to 4 and 2 to 3.
                 ind = scrOverride.Value + 1
-                For i As Integer = Data(454) To scrOverride.Value + 2 Step -1
+                For i As Integer = Data(dOvrCount) To scrOverride.Value + 2 Step -1
                     TmpOvrHeader(i) = TmpOvrHeader(i - 1)
                     For j As Integer = 0 To 19
                         TmpOvrPatchList(i, j) = TmpOvrPatchList(i - 1, j)
@@ -236,9 +236,9 @@ Partial Public Class frmMain
                 TmpOvrFxList(ind, i) = OvrFxList(i)
             Next
             DescOvr(ind + 1) = EditDesc
-            Data(454) += 1                          'Increase the number of overrides
+            Data(dOvrCount) += 1                          'Increase the number of overrides
             ' Maximum must be raised before Value is set, because a Value above Maximum throws.
-            scrOverride.Maximum = Data(454) - 1     'Set valid range of scrollbar, and display one
+            scrOverride.Maximum = Data(dOvrCount) - 1     'Set valid range of scrollbar, and display one
             ' Only an add into an empty list leaves ind equal to Value. Setting Value to its
             ' current number raises no ValueChanged, so the override is shown directly.
             If ind = scrOverride.Value Then
@@ -261,18 +261,18 @@ Partial Public Class frmMain
                 'Trying to remove the last override in the list, possibly the only one in the list
                 If scrOverride.Maximum = 0 Then
                     'Special case, last entry in list, which is empty
-                    Data(454) = 0
+                    Data(dOvrCount) = 0
                     DescOvr(1) = ""
                 Else
-                    Data(454) -= 1
+                    Data(dOvrCount) -= 1
                     ' Lowering Maximum below Value also pulls Value down. That raises ValueChanged
                     ' and shows the new last override.
                     scrOverride.Maximum -= 1
-                    DescOvr(Data(454) + 1) = ""      'Empty the desc
+                    DescOvr(Data(dOvrCount) + 1) = ""      'Empty the desc
                 End If
             Else
                 'Remove an override in the middle of the list
-                For i As Integer = scrOverride.Value To Data(454) - 2
+                For i As Integer = scrOverride.Value To Data(dOvrCount) - 2
                     TmpOvrHeader(i) = TmpOvrHeader(i + 1)
                     For j As Integer = 0 To 19
                         TmpOvrPatchList(i, j) = TmpOvrPatchList(i + 1, j)
@@ -282,7 +282,7 @@ Partial Public Class frmMain
                     Next
                     DescOvr(i + 1) = DescOvr(i + 2)
                 Next
-                Data(454) -= 1
+                Data(dOvrCount) -= 1
                 scrOverride.Maximum -= 1
             End If
             ' Needed because in the middle and single-entry cases Value does not change, so no
@@ -390,10 +390,10 @@ Partial Public Class frmMain
     Private Sub EnableOverrideButtons()
         'Enable/Disable the override buttons, depending on how many overrides there are
         butOvrAdd.Enabled = (GetFreeBytes(False) >= 3)
-        butOvrDelete.Enabled = Data(454) > 0
+        butOvrDelete.Enabled = Data(dOvrCount) > 0
         butOvrMovePrev.Enabled = scrOverride.Value > 0
-        butOvrMoveNext.Enabled = scrOverride.Value < Data(454) - 1
-        butOvrEdit.Enabled = Data(454) > 0
+        butOvrMoveNext.Enabled = scrOverride.Value < Data(dOvrCount) - 1
+        butOvrEdit.Enabled = Data(dOvrCount) > 0
     End Sub
 
     Private Sub ShowOverride()
@@ -411,16 +411,16 @@ Partial Public Class frmMain
         lstOvrOverrides.Items.Clear()
 
         'Display whether there are overrides at all
-        labOverrides.Visible = (Data(454) > 0)
-        labDescOvr.Visible = (Data(454) > 0)
+        labOverrides.Visible = (Data(dOvrCount) > 0)
+        labDescOvr.Visible = (Data(dOvrCount) > 0)
         labDescOvr.Text = ""
         ' A scrollbar range cannot be empty, so with no overrides Maximum stays 0 and the count
         ' checks hide everything.
-        scrOverride.Maximum = Data(454) - IIf(Data(454) > 0, 1, 0)
-        scrOverride.Enabled = Data(454) > 1
+        scrOverride.Maximum = Data(dOvrCount) - IIf(Data(dOvrCount) > 0, 1, 0)
+        scrOverride.Enabled = Data(dOvrCount) > 1
 
-        If Data(454) > 0 Then        'Only if there is at least one override
-            labOverrides.Text = Ordinal(scrOverride.Value + 1) & " Override of " & Data(454).ToString
+        If Data(dOvrCount) > 0 Then        'Only if there is at least one override
+            labOverrides.Text = Ordinal(scrOverride.Value + 1) & " Override of " & Data(dOvrCount).ToString
 
             'Show the patches
             If tmpbyte >> 4 < 15 Then
@@ -602,7 +602,7 @@ Partial Public Class frmMain
 
     Private Sub butLibAdd_Click(sender As Object, e As EventArgs) Handles butLibAdd.Click
         'Add a new library message
-        If Data(455) = 250 Then
+        If Data(dLibCount) = 250 Then
             MessageBox.Show("There is a maximum of " & 250.ToString & " books, cannot add more.", My.Application.Info.ProductName, _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -619,21 +619,21 @@ Partial Public Class frmMain
         If bLibSaved Then
             ' Unlike overrides, a new message is always appended at index Data(455), before the
             ' count grows.
-            TmpLibHeader(Data(455)) = EditLibMsgSize
+            TmpLibHeader(Data(dLibCount)) = EditLibMsgSize
             For i As Integer = 0 To EditLibMsgSize - 1
-                TmpLibData(Data(455), i) = EditLibMsgData(i)
+                TmpLibData(Data(dLibCount), i) = EditLibMsgData(i)
             Next
-            Data(455) += 1                          'Increase the number of library messages
+            Data(dLibCount) += 1                          'Increase the number of library messages
             GetFreeBytes(True)
             EnableOverrideButtons()
             ' Uses the increased count, so DescLib is 1-based like DescOvr.
-            DescLib(Data(455)) = EditDesc
-            scrLibrary.Maximum = (Data(455) - 1)    'Set valid range of scrollbar, and display one
-            scrLibrary.Enabled = (Data(455) > 1)
+            DescLib(Data(dLibCount)) = EditDesc
+            scrLibrary.Maximum = (Data(dLibCount) - 1)    'Set valid range of scrollbar, and display one
+            scrLibrary.Enabled = (Data(dLibCount) > 1)
             ' For the first message Value is already 0 and equal to Maximum, so no ValueChanged is
             ' raised and the message is shown directly. Otherwise, moving to the end shows the new
             ' message.
-            If Data(455) = 1 Then
+            If Data(dLibCount) = 1 Then
                 ShowLibMessage()
             Else
                 scrLibrary.Value = scrLibrary.Maximum

@@ -138,7 +138,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub SetMode(ByVal state As Boolean)
         Dim I As Integer
-        SetDataBit(1, state, 90)
+        SetDataBit(1, state, cMfcFlags)
         If state Then 'Show advanced tabs
             ' The guard stops the tabs being inserted twice. Positions 5 to 8 rely on exactly the
             ' five basic tabs being present.

@@ -41,7 +41,7 @@ Public Class frmPcEvents
             ' Data(457) holds four 2-bit codes, with slot S in bits 2S and 2S+1, so the first
             ' event sits in the lowest bits. Shift binds tighter than And, so this reads (byte >>
             ' shift) And 3. For example, &HE4 gives codes 0, 1, 2, 3.
-            P1 = Data(457) >> ((S << 1) And 7) And 3
+            P1 = Data(dPcEvents) >> ((S << 1) And 7) And 3
             ' Codes are not checked for repeats, so a byte of 0 lists Pause four times.
             lstEvents.Items.Add(EventNames(P1))
         Next
@@ -99,7 +99,7 @@ Public Class frmPcEvents
                 Next 'J
         Next 'I
         ' Only OK writes the byte and marks the data changed, while Cancel leaves it untouched.
-        Data(457) = P2
+        Data(dPcEvents) = P2
         SetDirtyState(True)
         Close()
     End Sub

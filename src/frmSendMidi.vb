@@ -15,13 +15,13 @@ Public Class frmSendMidi
 
 
         ' Data(455) is the count shown in the text. None and the full 250 get their own wording.
-        If Data(455) = 0 Then
+        If Data(dLibCount) = 0 Then
             labLibCount.Text = "You currently have no library books, but you can select any book number here and set up library books later."
-        ElseIf Data(455) = 250 Then
+        ElseIf Data(dLibCount) = 250 Then
             labLibCount.Text = "You currently have " & (250).ToString & " library books available."
         Else
             labLibCount.Text = "You currently have " & _
-                               Plural(Data(455), "library book", "s") & _
+                               Plural(Data(dLibCount), "library book", "s") & _
                                ", but you can select any book number here and set up additional library books later."
         End If
 
