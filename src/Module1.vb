@@ -323,7 +323,7 @@ Module Module1
     Public REL_NONE = Convert.ToByte("00000000", 2)
 
     ''--My global variables---
-    Public Data(0 To 2047) As Byte 'stores data from XML file
+    Public Data(0 To 2047) As Byte 'stores data from the EEP file
     Public bPedalSet(0 To 2) As Boolean 'used to determine if a Pedal is BS2
     Public BankPatchSelection As Byte
     Public BankPatchSelected As Boolean
