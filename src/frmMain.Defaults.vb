@@ -395,11 +395,11 @@ Partial Public Class frmMain
             Next
         Next
 
-        For xx = 1 To 250
+        For xx = 1 To LIB_MAX_INDEX
             ' Only indexes 1-250 are cleared; index 0 keeps whatever it held.
             DescLib(xx) = ""
         Next
-        For xx = 1 To 250
+        For xx = 1 To OVR_MAX_INDEX
             DescOvr(xx) = ""
         Next
         OnceWarning.bLibMax = False

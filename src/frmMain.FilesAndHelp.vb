@@ -183,8 +183,8 @@ Partial Public Class frmMain
                 chkSavePatchFx.Checked = bFxChk
                 ' More than 250 books is treated as bad data: the count is zeroed and no books are
                 ' decoded.
-                If Data(dLibCount) > 250 Then
-                    MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, there should not be more than " & 250.ToString, _
+                If Data(dLibCount) > LIB_MAX_INDEX Then
+                    MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, there should not be more than " & LIB_MAX_INDEX.ToString, _
                                     My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Data(dLibCount) = 0
                 Else
@@ -205,8 +205,8 @@ Partial Public Class frmMain
                 ' Overrides start right after the last library byte; if the book count was
                 ' rejected, TotalLibBytes is still 0 and they start at 1042.
                 OvrBuffLen = 1042 + TotalLibBytes
-                If Data(dOvrCount) > 250 Then
-                    MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, there should not be more than " & 250.ToString, _
+                If Data(dOvrCount) > OVR_MAX_INDEX Then
+                    MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, there should not be more than " & OVR_MAX_INDEX.ToString, _
                                     My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Data(dOvrCount) = 0
                 Else
@@ -336,8 +336,8 @@ Partial Public Class frmMain
 
             'We already have data written to data arrays, need to put this into the file
             'First save libraries
-            If Data(dLibCount) > 250 Then
-                MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, should not be more than " & 250.ToString, _
+            If Data(dLibCount) > LIB_MAX_INDEX Then
+                MessageBox.Show("Found " & Data(dLibCount).ToString & " library books, should not be more than " & LIB_MAX_INDEX.ToString, _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Data(dLibCount) = 0
             Else
@@ -355,8 +355,8 @@ Partial Public Class frmMain
             TmpLibBookLen = 1042 + OffSet
             'Now save the overrides
             OffSet = 0
-            If Data(dOvrCount) > 250 Then
-                MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, should not be more than " & 250.ToString, _
+            If Data(dOvrCount) > OVR_MAX_INDEX Then
+                MessageBox.Show("Found " & Data(dOvrCount).ToString & " overrides, should not be more than " & OVR_MAX_INDEX.ToString, _
                                 My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Data(dOvrCount) = 0
             Else
@@ -573,7 +573,7 @@ Partial Public Class frmMain
                                 ElseIf strInputLine.Substring(3, 1) = "=" Then
                                     'Found line in [library] section, try reading library number
                                     If Byte.TryParse(strInputLine.Substring(0, 3), LibNum) Then
-                                        If LibNum > 0 And LibNum <= 250 Then
+                                        If LibNum > 0 And LibNum <= LIB_MAX_INDEX Then
                                             DescLib(LibNum) = Strings.Left(Trim(Mid(strInputLine, 5)), 80)
                                         End If
                                     End If
@@ -582,7 +582,7 @@ Partial Public Class frmMain
                                 If strInputLine.Substring(3, 1) = "=" Then
                                     'Found line in [overrides] section, try reading library number
                                     If Byte.TryParse(strInputLine.Substring(0, 3), LibNum) Then
-                                        If LibNum > 0 And LibNum <= 250 Then
+                                        If LibNum > 0 And LibNum <= OVR_MAX_INDEX Then
                                             DescOvr(LibNum) = Strings.Left(Trim(Mid(strInputLine, 5)), 80)
                                         End If
                                     End If
@@ -605,15 +605,15 @@ Partial Public Class frmMain
         Dim j As Integer
         Dim FileName As String = strFileNow.Substring(0, Len(strFileNow) - 4) & ".nfo"
         'Check if there are any library or overdide descriptors
-        For i = 1 To 250
+        For i = 1 To LIB_MAX_INDEX
             If Trim(DescLib(i)) <> "" Then Exit For
         Next i
-        For j = 1 To 250
+        For j = 1 To OVR_MAX_INDEX
             If Trim(DescOvr(j)) <> "" Then Exit For
         Next j
         ' A For loop that finds nothing leaves its counter at 251, so both above 250 means every
         ' description is blank.
-        If i > 250 And j > 250 Then
+        If i > LIB_MAX_INDEX And j > OVR_MAX_INDEX Then
             'Nothing needs to be saved
             If File.Exists(FileName) Then
                 ' A leftover side file is removed; a failed delete is ignored.

@@ -224,8 +224,8 @@ Partial Public Class frmMain
         If sender.Checked Then
             chkCcUpDown.Checked = False
             chkRelayUpDown.Checked = False
-            spnDownLimit.Maximum = 250
-            spnUpLimit.Maximum = 250
+            spnDownLimit.Maximum = LIB_MAX_INDEX
+            spnUpLimit.Maximum = LIB_MAX_INDEX
             ' In the type byte, &H81 selects library books, &H80 selects relay and &HFF means off.
             ' The CC handler stores the CC number there instead.
             SetData(GetUpDownBaseAddress(), &H81)

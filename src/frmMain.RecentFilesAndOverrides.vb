@@ -192,8 +192,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub butOvrAdd_Click(sender As Object, e As EventArgs) Handles butOvrAdd.Click
         Dim ind As Integer
-        If Data(dOvrCount) = 250 Then
-            MessageBox.Show("There is a maximum of " & 250.ToString & " overrides, cannot add more.", My.Application.Info.ProductName, _
+        If Data(dOvrCount) = OVR_MAX_INDEX Then
+            MessageBox.Show("There is a maximum of " & OVR_MAX_INDEX.ToString & " overrides, cannot add more.", My.Application.Info.ProductName, _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -602,8 +602,8 @@ Partial Public Class frmMain
 
     Private Sub butLibAdd_Click(sender As Object, e As EventArgs) Handles butLibAdd.Click
         'Add a new library message
-        If Data(dLibCount) = 250 Then
-            MessageBox.Show("There is a maximum of " & 250.ToString & " books, cannot add more.", My.Application.Info.ProductName, _
+        If Data(dLibCount) = LIB_MAX_INDEX Then
+            MessageBox.Show("There is a maximum of " & LIB_MAX_INDEX.ToString & " books, cannot add more.", My.Application.Info.ProductName, _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
