@@ -963,10 +963,10 @@ Partial Class frmMain
         Me.butFsw09.ForeColor = System.Drawing.Color.Black
         Me.butFsw09.ImageAlign = System.Drawing.ContentAlignment.TopRight
         Me.butFsw09.Location = New System.Drawing.Point(289, 124)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeMidiPatchEffectTabs()
+        InitializePedalsTab()
+        InitializeStepperPcOverrideLibraryTabs()
+        InitializeFswMenu()
     End Sub
 
 End Class

@@ -7,7 +7,7 @@ Partial Public Class frmMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeMidiPatchEffectTabs()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.butFsw09.Name = "butFsw09"
         Me.butFsw09.Size = New System.Drawing.Size(121, 37)

@@ -3,7 +3,7 @@ Partial Class frmMain
     Implements System.Windows.Forms.IMessageFilter
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeStepperPcOverrideLibraryTabs()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.grpBS2.Text = " BS-2 Dual Footswitch Controls: "
         Me.grpBS2.Visible = False
