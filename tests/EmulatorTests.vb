@@ -62,7 +62,7 @@ Public Class EmulatorTests
         frm.spnEffectCCaOn.Value = 127
         frm.chkCcUpDown.Checked = True
         frm.spnUpDownCcNum.Value = 20
-        SlipTests.Books(New Byte() {&HC0, 7})
+        RegressionTests.Books(New Byte() {&HC0, 7})
         FileTests.Reload(frm)
         Assign(frm, frm.butFsw02, frm.mnuFswEffect1)
         Assign(frm, frm.butFsw03, frm.mnuFswBankUp)

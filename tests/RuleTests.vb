@@ -56,16 +56,16 @@ Public Class RuleTests
                           GetPatchOverrides(patch)
                           Return Actual(cFx1CCaNum) = 77
                       End Function
-        SlipTests.Override(5, &H1, &H1)
+        RegressionTests.Override(5, &H1, &H1)
         Assert.True(matches(5))
         Assert.False(matches(6))
-        SlipTests.Override(PATCH_COUNT + 2, &H1, &H1)
+        RegressionTests.Override(PATCH_COUNT + 2, &H1, &H1)
         Assert.True(matches(25))
         Assert.False(matches(30))
-        SlipTests.Override(PATCH_COUNT + &H10 + 3, &H1, &H1)
+        RegressionTests.Override(PATCH_COUNT + &H10 + 3, &H1, &H1)
         Assert.True(matches(153))
         Assert.False(matches(154))
-        SlipTests.Override(0, &HF1, &H1)
+        RegressionTests.Override(0, &HF1, &H1)
         TmpOvrPatchList(0, 37 \ 8) = CByte(1 << (37 And 7))
         Assert.True(matches(37))
         Assert.False(matches(36))
@@ -75,7 +75,7 @@ Public Class RuleTests
     <Fact>
     Public Sub FreeBytesCountBooksAndOverrides()
         StartEditor("TB-8")
-        SlipTests.Books(New Byte(2) {}, New Byte(3) {})
+        RegressionTests.Books(New Byte(2) {}, New Byte(3) {})
         Data(dOvrCount) = 2
         TmpOvrHeader(0) = &H21 ' three patches, one effect: 1 + 3 + 1
         TmpOvrHeader(1) = &HFF ' bitmap, eight summary bytes and MIDI: 1 + 20 + 8 + 1

@@ -1,7 +1,7 @@
 ''' <summary>
-''' The slips that gave wrong results, each through the program's own code.
+''' Faults that gave wrong results, each checked through the program's own code.
 ''' </summary>
-Public Class SlipTests
+Public Class RegressionTests
 
     ''' <summary>Puts library books in place as opening a file does.</summary>
     Friend Shared Sub Books(ParamArray books()() As Byte)
