@@ -152,13 +152,7 @@ Partial Public Class frmMain
                 End If
             Loop
             objFileIn.Close()
-            ' On error nothing from the file is kept: defaults are reloaded and the name is
-            ' dropped, so Save asks for a new one.
-            If bErr Then
-                LoadDefaults()
-                strFileNow = ""
-                Me.Text = My.Application.Info.ProductName
-            Else
+            If Not bErr Then
                 Me.Text = FilenameOnly(strFileNow) & " - " & My.Application.Info.ProductName
                 AddMru1(strFileNow)
                 ' Byte 1 is FSW_PER_PAGE as written by SaveFile; its value selects the model, and
@@ -252,10 +246,16 @@ Partial Public Class frmMain
         Catch ex As Exception
             If objFileIn IsNot Nothing Then objFileIn.Close()
             MessageBox.Show(ex.Message, My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            bErr = True
+        End Try
+
+        ' On error nothing from the file is kept: defaults are reloaded and the name is
+        ' dropped, so Save asks for a new one.
+        If bErr Then
             LoadDefaults()
             strFileNow = ""
             Me.Text = My.Application.Info.ProductName
-        End Try
+        End If
 
         ' Runs after success, error and exception alike, so the form always shows what is in Data
         ' and is left marked not dirty.
