@@ -70,11 +70,13 @@ Partial Public Class frmMain
         SetDirtyState(False)
         bLoadFinished = True
         ' Command() is the whole command line, so only a single path ending in .eep, in any case,
-        ' is tried. Any failure while opening falls through to a new file.
-        If Strings.Right(Command(), 4).ToLower = ".eep" Then 'Try to open file named in the command line
-            If File.Exists(Command()) Then 'Try to open file named in the command line
+        ' is tried, without the quotes that the shell may put around it. Any failure while opening
+        ' falls through to a new file.
+        Dim strCommand As String = Command().Trim(""""c)
+        If Strings.Right(strCommand, 4).ToLower = ".eep" Then 'Try to open file named in the command line
+            If File.Exists(strCommand) Then 'Try to open file named in the command line
                 Try
-                    strFileNow = System.IO.Path.GetFullPath(Command())
+                    strFileNow = System.IO.Path.GetFullPath(strCommand)
                     OpenFileNow()
                     bFileName = True
                 Catch ex As Exception

@@ -32,13 +32,18 @@ Public Class ProgramTests
         Dim file As String = Path.Combine(FileTests.NewFolder("command"), "given.eep")
         FileTests.SaveAs(frm, file)
         CloseAll()
-        Using p As Process = Start(file)
-            Try
-                Assert.NotEqual("", WaitForWindow("given\.eep - "))
-            Finally
-                p.Kill()
-            End Try
-        End Using
+        ' a path with a space comes in quotes, as a shell passes an opened file
+        Dim spaced As String = Path.Combine(FileTests.NewFolder("command line"), "given copy.eep")
+        IO.File.Copy(file, spaced)
+        For Each given As String In {file, """" & spaced & """"}
+            Using p As Process = Start(given)
+                Try
+                    Assert.NotEqual("", WaitForWindow(Path.GetFileName(given.Trim(""""c)).Replace(".", "\.") & " - "))
+                Finally
+                    p.Kill()
+                End Try
+            End Using
+        Next
     End Sub
 
     <Fact>
